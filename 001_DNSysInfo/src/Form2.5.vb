@@ -9,7 +9,7 @@ Partial Public Class Form2
 		Dim MyModelQuery As New ManagementObjectSearcher("Select MemoryType,Capacity  from Win32_PhysicalMemory")
 		Dim PhysicalMemory As ManagementObject
 		Dim ValName As Integer
-		Dim NTemp As Integer
+		Dim NTemp As Long
         Dim Cmd As Microsoft.Win32.RegistryKey, Tempt As String
         Dim NTemp1 As String
         Dim NTemp2 As UShort
@@ -32,7 +32,7 @@ Partial Public Class Form2
         ' stays Nothing and Label22 is left empty.
         For Each PhysicalMemory In MyModelQuery.Get()
             NTemp3 = PhysicalMemory.Item("Capacity")
-            NTemp = CInt(NTemp3.ToString())
+            NTemp = CLng(NTemp3.ToString())
 
             NTemp2 = PhysicalMemory.Item("MemoryType")
             NTemp1 = NTemp2.ToString()

@@ -293,11 +293,7 @@ Partial Public Class Form2
     ''' Also Nothing until assigned. The same Nothing-versus-empty rule applies here.
     ''' </summary>
     Dim iVal As String
-    ''' <summary>
-    ''' Nothing until an instance is assigned, so any member access before that throws
-    ''' NullReferenceException.
-    ''' </summary>
-    Dim WMICLASS As WmiClassMan
+    Dim WMICLASS As New WmiClassMan
     Dim TempVis As Boolean
     ''' <summary>
     ''' Nothing until something assigns a container to it.
