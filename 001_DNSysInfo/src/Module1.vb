@@ -228,7 +228,7 @@ Module Module1
     End Sub
 
     ''' <summary>
-    ''' Sets DNAlreadyRun when the process named in the pid file still runs, else writes this
+    ''' Sets DNAlreadyRun when another process named in the pid file still runs, else writes this
     ''' process's id there. A pid file works across processes under Mono too, where a named mutex
     ''' and a process-name search do not.
     ''' </summary>
@@ -236,8 +236,7 @@ Module Module1
         Dim PidFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "QUANEDEX Sys Info." & Environment.UserName & ".pid")
         Dim Own As Process = Process.GetCurrentProcess()
         Try
-            Dim Other As Process = Process.GetProcessById(CInt(IO.File.ReadAllText(PidFile)))
-            If Other.Id <> Own.Id And Not Other.HasExited And Other.ProcessName = Own.ProcessName Then
+            If Process.GetProcessById(CInt(IO.File.ReadAllText(PidFile))).Id <> Own.Id Then
                 DNAlreadyRun = True
                 Exit Sub
             End If
