@@ -8,13 +8,13 @@ Module Driver
 
     Sub Main(ByVal args() As String)
         Dim started As Func(Of Form1, Boolean) = Function(f) f.NotifyIcon1.Visible
+        If args(0) <> "decline" Then WhenOpen(Of Eula)(Sub(e) e.Button1.PerformClick())
         Select Case args(0)
             Case "decline"
                 WhenOpen(Of Eula)(Sub(e) e.Button2.PerformClick())
             Case "already"
                 AnswerMessageBox("OK")
             Case "exit"
-                WhenOpen(Of Eula)(Sub(e) e.Button1.PerformClick())
                 WhenOpen(Of Form1)(Sub(f) f.MenuItem6.PerformClick(), started)
             Case "settings-exit"
                 WhenOpen(Of Form1)(Sub(f) f.MenuItem3.PerformClick(), started)

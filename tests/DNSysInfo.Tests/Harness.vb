@@ -80,12 +80,17 @@ Public Module Harness
         Return titles
     End Function
 
+    Public EulasAgreed As Integer
+
     ''' <summary>
-    ''' The program's start as Sub Main does it, with the licence agreed if it is asked.
+    ''' The program's start as Sub Main does it (after LoadSettings, which Reset calls), with the
+    ''' licence agreed if it is asked.
     ''' </summary>
     Public Function StartDisplay() As Form1
-        WhenOpen(Of Eula)(Sub(e) e.Button1.PerformClick())
-        LoadSettings()
+        WhenOpen(Of Eula)(Sub(e)
+                              EulasAgreed += 1
+                              e.Button1.PerformClick()
+                          End Sub)
         Dim f As New Form1()
         f.Show()
         Assert.True(Pump(15, Function() f.NotifyIcon1.Visible AndAlso f.Visible = DNForm1Visible), "the display did not start")
@@ -141,7 +146,7 @@ Public Module Harness
     ''' </summary>
     Public Function Child(ByVal scenario As String, ByVal home As String) As Process
         IO.Directory.CreateDirectory(home)
-        Dim psi As New ProcessStartInfo("mono", """" & New Uri(Assembly.GetExecutingAssembly().CodeBase).LocalPath & """ " & scenario)
+        Dim psi As New ProcessStartInfo("mono", """" & Assembly.GetExecutingAssembly().Location & """ " & scenario)
         psi.UseShellExecute = False
         psi.EnvironmentVariables("HOME") = home
         psi.EnvironmentVariables("TMPDIR") = home

@@ -7,23 +7,22 @@ Public Class StartTests
     <Fact>
     Public Sub FirstRunShowsTheLicenceThenTheDisplayAndTrayIcon()
         Reset()
-        Dim eulas As List(Of Eula) = WhenOpen(Of Eula)(Sub(e) e.Button1.PerformClick())
+        Dim agreed As Integer = EulasAgreed
         Dim f As Form1 = StartDisplay()
-        Assert.Single(eulas)
+        Assert.Equal(agreed + 1, EulasAgreed)
         Assert.True(f.Visible)
         Assert.Equal("True", Setting("UserAcceptEula"))
         Assert.Equal(ProgramVersion, Setting("OldVersion"))
         Finish(f)
 
         ' Agreed for this version: the next start asks no more; a new version asks again.
-        Dim again As List(Of Eula) = WhenOpen(Of Eula)(Sub(e) e.Button1.PerformClick())
         f = StartDisplay()
         Finish(f)
-        Assert.Empty(again)
+        Assert.Equal(agreed + 1, EulasAgreed)
         SaveSetting("DNSysinfo", "Options", "OldVersion", "1.0.0")
         f = StartDisplay()
         Finish(f)
-        Assert.Single(again)
+        Assert.Equal(agreed + 2, EulasAgreed)
     End Sub
 
     <Fact>

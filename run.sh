@@ -1,0 +1,13 @@
+#!/bin/sh
+# Starts QUANEDEX Sys Info under Mono with its stand-ins from stubs/ (see README.md).
+here=$(cd "$(dirname "$0")" && pwd)
+dotnet build "$here/001_DNSysInfo/src/DNSysInfo.vbproj" -nologo -v q || exit 1
+port=${UPDATE_PORT:-8931}
+python3 "$here/stubs/update-server.py" "$here/stubs/updates" "$port" &
+server=$!
+export http_proxy="http://127.0.0.1:$port/" PATH="$here/stubs/bin:$PATH" MONO_IOMAP=all
+mono "$here/001_DNSysInfo/src/bin/Debug/net48/QUANEDEX Sys Info.exe"
+# Reset restarts the program: the stand-ins stay while a copy named in the pid file runs.
+pidfile="${TMPDIR:-/tmp}/QUANEDEX Sys Info.$(id -un).pid"
+while [ -f "$pidfile" ] && kill -0 "$(cat "$pidfile")" 2>/dev/null; do sleep 2; done
+kill "$server"
