@@ -147,8 +147,6 @@ Public Class Form1
     ''' "HH:mm:ss - CPU: 12%", two tabs, " RAM: 45%", two tabs, " Virt. Mem: 30%".
     ''' </summary>
     Public Sub RecLog()
-        Recording = True
-
         ' Write errors are ignored, including when no file is open on canal.
         On Error Resume Next
         Dim info As String
