@@ -1062,12 +1062,12 @@ Public Class Form1
                     If DBPB1Val >= DNAlCpuHigh And DBPB2Val >= DNAlRamHigh Then
 
                         DNAlertDisplayed = True
-                        ShowMessAl()
+                        BeginInvoke(New MethodInvoker(AddressOf ShowMessAl))
                     End If
                 ElseIf DNAlHighConditionAnd = False Then
                     If DBPB1Val >= DNAlCpuHigh Or DBPB2Val >= DNAlRamHigh Then
                         DNAlertDisplayed = True
-                        ShowMessAl()
+                        BeginInvoke(New MethodInvoker(AddressOf ShowMessAl))
                     End If
                 End If
             ElseIf DNAlTimeCount = True Then
@@ -1078,7 +1078,7 @@ Public Class Form1
                     ' below its threshold restarts the count.
                     If DNAlTimeElapsed > DNAlActiveTime And DBPB1Val >= DNAlCpuHigh And DBPB2Val >= DNAlRamHigh Then
                         DNAlertDisplayed = True
-                        ShowMessAl()
+                        BeginInvoke(New MethodInvoker(AddressOf ShowMessAl))
                         DNAlTimeElapsed = 0
                     ElseIf DBPB1Val < DNAlCpuHigh Or DBPB2Val < DNAlRamHigh Then
                         DNAlTimeElapsed = 0
@@ -1086,7 +1086,7 @@ Public Class Form1
                 ElseIf DNAlHighConditionAnd = False Then
                     If DNAlTimeElapsed > DNAlActiveTime And (DBPB1Val >= DNAlCpuHigh Or DBPB2Val >= DNAlRamHigh) Then
                         DNAlertDisplayed = True
-                        ShowMessAl()
+                        BeginInvoke(New MethodInvoker(AddressOf ShowMessAl))
                         DNAlTimeElapsed = 0
                     ElseIf DBPB1Val < DNAlCpuHigh And DBPB2Val < DNAlRamHigh Then
                         DNAlTimeElapsed = 0
@@ -1118,8 +1118,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Shows the alert modally (message type 2). Timer7 keeps ticking during ShowDialog; with
-    ''' DNAlertDisplayed True, only its low-recovery branch can run then. Both flags are cleared on
+    ''' Shows the alert modally (message type 2). Timer7 posts it rather than calling it, so that
+    ''' Timer7 keeps ticking during ShowDialog (Mono's timers do not tick inside their own Tick);
+    ''' with DNAlertDisplayed True, only its low-recovery branch can run then. Both flags are cleared on
     ''' close so the next high condition can alert again.
     ''' </summary>
     Public Sub ShowMessAl()

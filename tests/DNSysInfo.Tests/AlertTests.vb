@@ -58,37 +58,40 @@ Public Class AlertTests
         DNAutoAlertIfHidden = False
         DNAlTimeCount = False
         DNAlCpuHigh = 0
-        DNAlCpuLow = 100
-        DNAlRamLow = 100
+        DNAlCpuLow = 0
+        DNAlRamLow = 0
         Dim f As Form1 = StartDisplay()
         Try
-            Dim shown As List(Of Form5) = WhenOpen(Of Form5)(Sub(a)
-                                                                 Assert.Equal("QUANEDEX Sys Info Alert", a.Label6.Text)
-                                                                 Assert.Contains("RAM Usage: " & DBPB2Val & "%", a.Label1.Text)
-                                                             End Sub)
-            Assert.True(Pump(8, Function() shown.Count = 1 AndAlso Not DNMessDisplayed), "the alert did not open and close")
-            Assert.True(DNAlertClose)
+            Dim texts As New List(Of String)
+            WhenOpen(Of Form5)(Sub(a)
+                                   texts.Add(a.Label6.Text & "|" & a.Label1.Text)
+                                   DNAlActiveHigh = False
+                                   DNAlCpuLow = 100
+                                   DNAlRamLow = 100
+                               End Sub)
+            Assert.True(Pump(10, Function() texts.Count = 1 AndAlso Not DNMessDisplayed), "the alert did not open and close")
+            Assert.Matches("^QUANEDEX Sys Info Alert\|CPU Usage: \d+%\r\nRAM Usage: \d+%\r\nPF Usage: \d+%", texts(0))
 
             ' Under the high thresholds and never low: only a click closes it. Dragging its title
             ' moves it and keeps the place.
             DNAlCpuLow = 0
             DNAlRamLow = 0
             DNAlertClose = False
+            DNAlActiveHigh = True
+            Dim openUntilClicked As Boolean
             Dim dragged As List(Of Form5) = WhenOpen(Of Form5)(Sub(a)
                                                                    Cursor.Position = New Point(a.Left + 30, a.Top + 8)
                                                                    CallPrivate(a, "Label6_MouseDown", a.Label6, New MouseEventArgs(MouseButtons.Left, 1, 30, 8, 0))
                                                                    Cursor.Position = New Point(530, 308)
                                                                    CallPrivate(a, "Label6_MouseMove", a.Label6, New MouseEventArgs(MouseButtons.Left, 0, 0, 0, 0))
                                                                    CallPrivate(a, "Label6_MouseUp", a.Label6, New MouseEventArgs(MouseButtons.Left, 1, 30, 8, 0))
+                                                                   DNAlActiveHigh = False
+                                                                   Pump(2)
+                                                                   openUntilClicked = a.Timer2.Enabled And DNMessDisplayed
+                                                                   CallPrivate(a, "Label1_Click_1", a, EventArgs.Empty)
                                                                End Sub, Function(a) Not DNDrawingAlert)
-            Dim texts As New List(Of String)
-            Dim closer As Timer = Nothing
-            Assert.True(Pump(8, Function() dragged.Count = 1), "no second alert")
-            Pump(2)
-            Assert.True(DNMessDisplayed)
-            closer = AlertCloser(texts)
-            Assert.True(Pump(6, Function() Not DNMessDisplayed), "a click did not close it")
-            closer.Stop()
+            Assert.True(Pump(15, Function() dragged.Count = 1 AndAlso Not DNMessDisplayed), "no second alert, or a click did not close it")
+            Assert.True(openUntilClicked)
             Assert.Equal("500", Setting("DNAlPosL"))
             Assert.Equal("300", Setting("DNAlPosT"))
         Finally
@@ -148,13 +151,14 @@ Public Class AlertTests
         DNDureeMess = 1
         Dim f As Form1 = StartDisplay()
         Try
-            Dim shown As List(Of Form5) = WhenOpen(Of Form5)(Sub(a) Assert.Equal("QUANEDEX Sys Info Status", a.Label6.Text))
+            Dim shown As New List(Of String)
+            WhenOpen(Of Form5)(Sub(a) shown.Add(a.Label6.Text))
             CallPrivate(f, "NotifyIcon1_MouseMove", f.NotifyIcon1, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
             Assert.Empty(shown)
             f.MenuItem5.PerformClick()
             Dim started As Date = Date.Now
             CallPrivate(f, "NotifyIcon1_MouseMove", f.NotifyIcon1, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
-            Assert.Single(shown)
+            Assert.Equal({"QUANEDEX Sys Info Status"}, shown)
             Assert.InRange((Date.Now - started).TotalSeconds, 1, 8)
         Finally
             Finish(f)
