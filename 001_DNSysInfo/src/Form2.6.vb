@@ -304,7 +304,7 @@ Partial Public Class Form2
         FileClose()
         ' A fresh instance is started from the startup folder under this fixed file name. It
         ' reads the registry again, so the deleted keys come back with their defaults.
-        Dim xinfo As New ProcessStartInfo(Application.StartupPath & "\QUANEDEX Sys Info.exe")
+        Dim xinfo As New ProcessStartInfo(IO.Path.Combine(Application.StartupPath, "QUANEDEX Sys Info.exe"))
         xinfo.WindowStyle = ProcessWindowStyle.Normal
         ' End stops this process at once without running form closing events. Any state that
         ' must persist has to be written before this line.
@@ -376,7 +376,7 @@ Partial Public Class Form2
         SaveSetting("DNSysinfo", "Options", "DBPB2Color", 3)
         SaveSetting("DNSysinfo", "Options", "DBPB3Color", 2)
         FileClose()
-        Dim xinfo As New ProcessStartInfo(Application.StartupPath & "\QUANEDEX Sys Info.exe")
+        Dim xinfo As New ProcessStartInfo(IO.Path.Combine(Application.StartupPath, "QUANEDEX Sys Info.exe"))
         xinfo.WindowStyle = ProcessWindowStyle.Normal
         Process.Start(xinfo)
         End

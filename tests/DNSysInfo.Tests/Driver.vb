@@ -20,6 +20,8 @@ Module Driver
                 WhenOpen(Of Form1)(Sub(f) f.MenuItem3.PerformClick(), started)
                 WhenOpen(Of Form2)(Sub(s) s.Button2.PerformClick(), Function(s) Not InitializingDN)
             Case "reset", "reset-colors"
+                SaveSetting("DNSysinfo", "Options", "DNShowPerc1", False)
+                SaveSetting("DNSysinfo", "Options", "DNCol5-1", Color.Orange.ToArgb())
                 WhenOpen(Of Form1)(Sub(f) f.MenuItem3.PerformClick(), started)
                 WhenOpen(Of Form2)(Sub(s)
                                        AnswerMessageBox("Yes")

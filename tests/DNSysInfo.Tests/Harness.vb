@@ -19,6 +19,8 @@ Public Module Harness
     ''' Fresh settings, read back as the start reads them, and the shared state of a new start.
     ''' </summary>
     Public Sub Reset()
+        Pending.ForEach(Sub(t) t.Stop())
+        Pending.Clear()
         Try
             DeleteSetting("DNSysinfo")
         Catch
@@ -45,12 +47,18 @@ Public Module Harness
     End Function
 
     ''' <summary>
+    ''' The timers of WhenOpen; Reset stops those that a test left waiting.
+    ''' </summary>
+    Private ReadOnly Pending As New List(Of Timer)
+
+    ''' <summary>
     ''' Once an open form of type T is ready, runs act on it, from a timer, so that a modal
     ''' dialog is answered from inside its own loop. Returns the forms it acted on.
     ''' </summary>
     Public Function WhenOpen(Of T As Form)(ByVal act As Action(Of T), Optional ByVal ready As Func(Of T, Boolean) = Nothing) As List(Of T)
         Dim seen As New List(Of T)
         Dim tm As New Timer With {.Interval = 100}
+        Pending.Add(tm)
         AddHandler tm.Tick, Sub()
                                 For Each f As Form In Application.OpenForms
                                     Dim x As T = TryCast(f, T)
@@ -67,18 +75,14 @@ Public Module Harness
     End Function
 
     ''' <summary>
-    ''' Answers the next message box with the button of that text; returns its titles.
+    ''' Answers the next message box with the button of that text, and adds its title to titles.
     ''' </summary>
-    Public Function AnswerMessageBox(ByVal button As String) As List(Of String)
-        Dim titles As New List(Of String)
+    Public Sub AnswerMessageBox(ByVal button As String, Optional ByVal titles As List(Of String) = Nothing)
         WhenOpen(Of Form)(Sub(box)
-                              titles.Add(box.Text)
-                              For Each c As Control In box.Controls
-                                  If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = button Then CType(c, Button).PerformClick()
-                              Next
+                              If titles IsNot Nothing Then titles.Add(box.Text)
+                              box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
                           End Sub, Function(f) f.GetType().Name = "MessageBoxForm")
-        Return titles
-    End Function
+    End Sub
 
     Public EulasAgreed As Integer
 
@@ -117,15 +121,22 @@ Public Module Harness
     End Function
 
     ''' <summary>
-    ''' Opens the settings window through the tray menu, runs act in it and closes it.
+    ''' Opens the settings window through the tray menu, runs act in it and closes it. A failure
+    ''' in act is raised here, past the menu's own error handler.
     ''' </summary>
     Public Sub InSettings(ByVal f As Form1, ByVal act As Action(Of Form2))
+        Dim failure As Exception = Nothing
         Dim opened As List(Of Form2) = WhenOpen(Of Form2)(Sub(s)
                                                                Pump(0.3)
-                                                               act(s)
+                                                               Try
+                                                                   act(s)
+                                                               Catch ex As Exception
+                                                                   failure = ex
+                                                               End Try
                                                                s.Close()
                                                            End Sub, Function(s) Not InitializingDN)
         f.MenuItem3.PerformClick()
+        If failure IsNot Nothing Then Throw New Exception("in the settings window", failure)
         Assert.Single(opened)
     End Sub
 
