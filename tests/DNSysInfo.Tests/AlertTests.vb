@@ -43,6 +43,7 @@ Public Class AlertTests
         AddHandler closer.Tick, Sub()
                                     For Each a As Form5 In Application.OpenForms.OfType(Of Form5)().ToList()
                                         If Not DNDrawingAlert AndAlso a.Timer2.Enabled Then
+                                            Shown.Add(a)
                                             texts.Add(a.Label6.Text & "|" & a.Label1.Text)
                                             CallPrivate(a, "Label1_Click_1", a, EventArgs.Empty)
                                         End If

@@ -65,6 +65,7 @@ Public Module Harness
                                     If x IsNot Nothing AndAlso x.Visible AndAlso (ready Is Nothing OrElse ready(x)) Then
                                         tm.Stop()
                                         seen.Add(x)
+                                        Shown.Add(x)
                                         act(x)
                                         Exit For
                                     End If
@@ -102,11 +103,20 @@ Public Module Harness
     End Function
 
     ''' <summary>
+    ''' The dialogs that the tests answered. Finish disposes them on the thread that showed them:
+    ''' finalized later, Mono's forms would reach a message loop that has ended.
+    ''' </summary>
+    Public ReadOnly Shown As New List(Of Form)
+
+    ''' <summary>
     ''' Stops a display that a test started (closing it would end the process).
     ''' </summary>
     Public Sub Finish(ByVal f As Form1)
         f.EndDNSys()
         f.Hide()
+        f.Dispose()
+        Shown.ForEach(Sub(d) d.Dispose())
+        Shown.Clear()
     End Sub
 
     ''' <summary>
