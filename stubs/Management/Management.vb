@@ -67,12 +67,6 @@ Namespace System.Management
             m_Objects = objects
         End Sub
 
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return m_Objects.Count
-            End Get
-        End Property
-
         Public Function GetEnumerator() As ManagementObjectEnumerator
             Return New ManagementObjectEnumerator(m_Objects)
         End Function
@@ -262,7 +256,6 @@ Namespace System.Management
                 If l2.EndsWith("M") Then l2Kb *= 1024UI
             End If
             Return One("Caption", caption, "Description", caption, "Name", name,
-                       "Family", CUShort(Val(Field(fields, "cpu family", "CPU architecture"))),
                        "DeviceID", "CPU0", "Manufacturer", If(Field(fields, "vendor_id", "CPU implementer"), ""),
                        "MaxClockSpeed", ClockMHz("cpuinfo_max_freq", fields),
                        "CurrentClockSpeed", ClockMHz("scaling_cur_freq", fields),
@@ -310,8 +303,7 @@ Namespace System.Management
                 Dim caps As New List(Of UShort) From {3, 7}
                 If ReadText("/sys/block/" & dev & "/device/type") = "5" AndAlso ReadText("/sys/block/" & dev & "/ro") = "0" Then caps.Add(4)
                 result.AddRange(One("Name", "/dev/" & dev, "Status", "OK", "MediaLoaded", ReadText(block & "/size", "0") <> "0",
-                                    "MaxMediaSize", Nothing, "Capabilities", caps.ToArray(), "MaximumComponentLength", 255UI,
-                                    "NeedsCleaning", False))
+                                    "Capabilities", caps.ToArray(), "MaximumComponentLength", 255UI))
             Next
             Return result
         End Function

@@ -43,6 +43,32 @@ Public Class DisplayTests
     End Sub
 
     <Fact>
+    Public Sub LoadTiersPickTheEndColourAndLinearUsesTheFirst()
+        Reset()
+        Dim f As Form1 = StartDisplay()
+        Try
+            Dim ends As New List(Of Color)
+            InSettings(f, Sub(s)
+                              s.Timer3.Enabled = False
+                              For Each load As Integer In {32, 33, 65, 66, 84, 85}
+                                  DBPB1Val = load
+                                  ' The band comes from the value that the previous tick set.
+                                  CallPrivate(s, "Timer3_Tick", s.Timer3, EventArgs.Empty)
+                                  CallPrivate(s, "Timer3_Tick", s.Timer3, EventArgs.Empty)
+                                  ends.Add(s.PB1bis.Gradient_Fill_2)
+                              Next
+                              DBPB1ColorType = 2
+                              CallPrivate(s, "Timer3_Tick", s.Timer3, EventArgs.Empty)
+                              ends.Add(s.PB1bis.Gradient_Fill_2)
+                          End Sub)
+            Dim c As Integer = DBPB1Color
+            Assert.Equal({DNCol(c, 2), DNCol(c, 3), DNCol(c, 3), DNCol(c, 4), DNCol(c, 4), DNCol(c, 5), DNCol(c, 1)}, ends)
+        Finally
+            Finish(f)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LedModeWritesCpuAndRamInDots()
         Reset()
         DNLCDMode = True
