@@ -1,5 +1,3 @@
-Imports System.Collections.Generic
-
 ''' <summary>
 ''' Draws its Text as a dot matrix. Each character is a cell of 6 x 5 dots (a 5 x 5 glyph and one
 ''' blank column); each dot is DotWidth x DotHeight pixels with DotSpace between dots. Lit dots are

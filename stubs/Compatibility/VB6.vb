@@ -1,8 +1,5 @@
 ' Stand-in for Microsoft.VisualBasic.Compatibility (the VB6 compatibility library), which is not
 ' on this machine. It holds only the members that Form7 and its designer call.
-Imports System.Collections.Generic
-Imports System.ComponentModel
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

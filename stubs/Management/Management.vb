@@ -1,9 +1,6 @@
 ' Stand-in for System.Management (WMI), whose Mono version throws NotImplementedException on every
 ' query. It holds only the members that the program calls, and answers each WMI class that the
 ' program queries from this machine: /proc, /sys, /etc/os-release and the host name.
-Imports System.Collections.Generic
-Imports System.IO
-Imports System.Linq
 
 Namespace System.Management
 

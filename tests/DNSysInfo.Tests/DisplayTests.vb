@@ -1,5 +1,3 @@
-Imports DN_Sys_Info
-
 Public Class DisplayTests
 
     ''' <summary>

@@ -1,5 +1,3 @@
-Imports DN_Sys_Info
-
 ''' <summary>
 ''' The entry point when the process tests run this assembly as a program: it starts the program
 ''' through its own Sub Main and answers its dialogs as the scenario names.

@@ -1,5 +1,3 @@
-Imports DN_Sys_Info
-
 Public Class FormsTests
 
     Private Shared ReadOnly Stubs As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs"))

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports DN_Sys_Info
-
 ''' <summary>
 ''' Shared steps of the tests: the program's own start, a message pump, scripted answers to the
 ''' dialogs that the program opens, and the program in a child process for the paths that end it.

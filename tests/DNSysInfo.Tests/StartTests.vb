@@ -1,5 +1,3 @@
-Imports DN_Sys_Info
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class StartTests
