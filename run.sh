@@ -7,7 +7,6 @@ python3 "$here/stubs/update-server.py" "$here/stubs/updates" "$port" &
 server=$!
 export http_proxy="http://127.0.0.1:$port/" PATH="$here/stubs/bin:$PATH" MONO_IOMAP=all
 mono "$here/001_DNSysInfo/src/bin/Debug/net48/QUANEDEX Sys Info.exe"
-# Reset restarts the program: the stand-ins stay while a copy named in the pid file runs.
-pidfile="${TMPDIR:-/tmp}/QUANEDEX Sys Info.$(id -un).pid"
-while [ -f "$pidfile" ] && kill -0 "$(cat "$pidfile")" 2>/dev/null; do sleep 2; done
+# Reset restarts the program (started before this copy ends): the stand-ins stay while a copy runs.
+while grep -qs "QUANEDEX Sys Info[.]exe" /proc/[0-9]*/cmdline; do sleep 2; done
 kill "$server"

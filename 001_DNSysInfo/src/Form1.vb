@@ -1128,6 +1128,7 @@ Public Class Form1
 
         FrmMessAlert = New Form5()
         DNMessageType = 2
+        DNAlertClose = False
 
         DNMessDisplayed = True
 

@@ -2459,7 +2459,7 @@ Partial Public Class Form2
         Me.GroupBox7.Controls.Add(Me.Label52)
         Me.GroupBox7.Controls.Add(Me.Label51)
         Me.GroupBox7.Controls.Add(Me.Label30)
-        Me.GroupBox7.Location = New System.Drawing.Point(884, 88)
+        Me.GroupBox7.Location = New System.Drawing.Point(284, 148)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(300, 260)
         Me.GroupBox7.TabIndex = 38
@@ -2779,7 +2779,7 @@ Partial Public Class Form2
         'GroupBox8
         '
         Me.GroupBox8.Controls.Add(Me.Panel11)
-        Me.GroupBox8.Location = New System.Drawing.Point(608, 80)
+        Me.GroupBox8.Location = New System.Drawing.Point(6, 148)
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(272, 492)
         Me.GroupBox8.TabIndex = 42

@@ -14,6 +14,8 @@ Partial Public Class Form2
         Dim NTemp1 As String
         Dim NTemp2 As UShort
         Dim NTemp3 As ULong
+        ' Under Mono, showing the form again after a declined reset runs Load again: it keeps its place.
+        If AffAvail Then Exit Sub
         ' Parks the form off-screen to the left while it loads; Timer2_Tick later centres it and
         ' makes it visible.
         Me.Left = (0 - (Me.Width + 500))

@@ -71,11 +71,10 @@ Public Class AlertTests
             Assert.True(Pump(10, Function() texts.Count = 1 AndAlso Not DNMessDisplayed), "the alert did not open and close")
             Assert.Matches("^QUANEDEX Sys Info Alert\|CPU Usage: \d+%\r\nRAM Usage: \d+%\r\nPF Usage: \d+%", texts(0))
 
-            ' Under the high thresholds and never low: only a click closes it. Dragging its title
-            ' moves it and keeps the place.
+            ' A second alert, after that low-recovery close, under the high thresholds and never low:
+            ' only a click closes it. Dragging its title moves it and keeps the place.
             DNAlCpuLow = 0
             DNAlRamLow = 0
-            DNAlertClose = False
             DNAlActiveHigh = True
             Dim openUntilClicked As Boolean
             Dim dragged As List(Of Form5) = WhenOpen(Of Form5)(Sub(a)

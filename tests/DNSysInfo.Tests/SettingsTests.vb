@@ -134,6 +134,8 @@ Public Class SettingsTests
                               Assert.StartsWith("CPU: ", s.TreeView2.Nodes(0).Text)
                               Assert.StartsWith("Motherboard", s.TreeView2.Nodes(1).Text)
                               Assert.True(s.TreeView2.Nodes(2).Nodes.Count = 6)
+                              ' Inside the window (Mono's layout of the designer clips the bottom of the form).
+                              Assert.True(s.GroupBox8.Visible And s.ClientRectangle.Contains(s.GroupBox8.Location) And s.GroupBox8.Right <= s.ClientSize.Width)
                               CallPrivate(s, "LinkLabel22_LinkClicked", s.LinkLabel22, Click(s.LinkLabel22))
                               Assert.Equal(1, s.lstProc.Items.Cast(Of String)().Count(Function(i) i = "[Processes]"))
                               CallPrivate(s, "LinkLabel21_LinkClicked", s.LinkLabel21, Click(s.LinkLabel21))
@@ -155,6 +157,8 @@ Public Class SettingsTests
             InSettings(f, Sub(s)
                               Assert.Equal(Color.Lime.ToArgb(), s.Label74.BackColor.ToArgb())
                               Assert.Equal(Color.Orange.ToArgb(), s.Label51.BackColor.ToArgb())
+                              CallPrivate(s, "LinkLabel8_LinkClicked", s.LinkLabel8, Click(s.LinkLabel8))
+                              Assert.True(s.GroupBox7.Visible And s.ClientRectangle.Contains(s.GroupBox7.Location) And s.GroupBox7.Right <= s.ClientSize.Width)
                               s.ComboBox1.SelectedItem = "User Def 1"
                               ' The bar background through the colour dialog, answered with OK.
                               WhenOpen(Of Form)(Sub(d)
@@ -181,13 +185,23 @@ Public Class SettingsTests
         Dim f As Form1 = StartDisplay()
         Try
             Dim titles As New List(Of String)
-            InSettings(f, Sub(s)
-                              For Each link As LinkLabel In {s.LinkLabel6, s.LinkLabel39}
-                                  AnswerMessageBox("No", titles)
-                                  CallPrivate(s, link.Name & "_LinkClicked", link, Click(link))
-                                  Pump(3, Function() titles.Count = If(link Is s.LinkLabel6, 1, 2) AndAlso s.Visible)
-                              Next
-                          End Sub)
+            ' Each link hides the settings, which ends their ShowDialog, then asks; No shows them again.
+            For Each name As String In {"LinkLabel6", "LinkLabel39"}
+                Dim opened As List(Of Form2) = WhenOpen(Of Form2)(Sub(s)
+                                                                       Pump(0.3)
+                                                                       AnswerMessageBox("No", titles)
+                                                                       Dim link As LinkLabel = CType(s.Controls.Find(name, True)(0), LinkLabel)
+                                                                       CallPrivate(s, name & "_LinkClicked", link, Click(link))
+                                                                   End Sub, Function(s) Not InitializingDN)
+                f.MenuItem3.PerformClick()
+                Dim back As Form2 = opened.Single()
+                Assert.True(Pump(5, Function() titles.Count = If(name = "LinkLabel6", 1, 2) AndAlso back.Visible AndAlso Not ResetAsk))
+                Pump(1.5)
+                Assert.True(back.Visible And Screen.PrimaryScreen.Bounds.Contains(back.Bounds), "the settings window is not back on screen")
+                back.Close()
+                ' Closed after No, the settings leave auto-hide and the alerts free again.
+                Assert.False(DNForm2Visible)
+            Next
             Assert.Equal({"QUANEDEX Sys Info - Reset Settings", "QUANEDEX Sys Info - Reset Defined Colors"}, titles)
             Assert.Equal(CStr(Color.Orange.ToArgb()), Setting("DNCol5-1"))
             Assert.Equal("False", Setting("DNShowPerc1"))
