@@ -263,7 +263,7 @@ Public Class Form1
         '--- Add % Processor Time counter.
         '--- This is an example of a single instance counter.
         '--- Doc: the name we will use to identify this counter
-        strDupeCounterName = "\Processor(0)\% Processor Time"
+        strDupeCounterName = "\Processor(_Total)\% Processor Time"
         AddCounter(strDupeCounterName, hQuery)
 
         '--- Add # Processes counter to the query.
@@ -521,10 +521,10 @@ Public Class Form1
 #Region "OnTick"
 
     ''' <summary>
-    ''' Returns True when the downloaded version is higher. Dots are removed and the digits compared
-    ''' as numbers; e.g. local "1.2.3" gives 123 and remote "1.3.0" gives 130, so True. Val stops at
-    ''' the first character that is not part of a number, and any network or parse error returns
-    ''' False.
+    ''' Returns True when the downloaded version is higher. The parts are compared as numbers from
+    ''' the left until two differ, a missing part counting as 0; e.g. local "1.2.10" against remote
+    ''' "1.3.0" is True. Val stops at the first character that is not part of a number, and any
+    ''' network or parse error returns False.
     ''' </summary>
     Public Function CheckUpdt() As Boolean
         Try
@@ -535,25 +535,20 @@ Public Class Form1
             Dim arrVcWebBuff() As Byte = vcWebClient.DownloadData(vcWeb)
             Dim vcStr As String = System.Text.Encoding.ASCII.GetString( _
             arrVcWebBuff)
-            Dim verI As String = Application.ProductVersion
-            Dim verII As String = vcStr
-            Dim verInum As String = ""
-            Dim verIInum As String = ""
+            Dim verI() As String = Split(Application.ProductVersion, ".")
+            Dim verII() As String = Split(vcStr, ".")
+            Dim verInum As Double = 0
+            Dim verIInum As Double = 0
             Dim verT As Integer
-            For verT = 1 To Len(verI)
-                If Mid(verI, verT, 1) <> "." Then
-                    verInum = verInum & Mid(verI, verT, 1)
-                End If
+            For verT = 0 To Math.Max(UBound(verI), UBound(verII))
+                verInum = If(verT > UBound(verI), 0, Val(verI(verT)))
+                verIInum = If(verT > UBound(verII), 0, Val(verII(verT)))
+                If verInum <> verIInum Then Exit For
             Next verT
-            For verT = 1 To Len(verII)
-                If Mid(verII, verT, 1) <> "." Then
-                    verIInum = verIInum & Mid(verII, verT, 1)
-                End If
-            Next verT
-            If Val(verInum) < Val(verIInum) Then
+            If verInum < verIInum Then
                 Return True
             End If
-            If Val(verInum) >= Val(verIInum) Then
+            If verInum >= verIInum Then
                 Return False
             End If
         Catch

@@ -66,8 +66,9 @@ Partial Public Class Form2
         Label22.Text = NTemp1
         ' Each division is assigned to an Integer, so every step rounds to the nearest whole
         ' number. For example, a TickCount of 9,000,000 gives 9000 s, then 150 min, then 2.5,
-        ' which rounds to 2 hours.
-        ValName = System.Environment.TickCount / 1000
+        ' which rounds to 2 hours. TickCount is read unsigned, as the system counts it, so it does
+        ' not turn negative after 24.9 days.
+        ValName = (System.Environment.TickCount And &HFFFFFFFFL) / 1000
         'hours
         ValName = ValName / 60
         ValName = ValName / 60
@@ -362,7 +363,7 @@ Partial Public Class Form2
         ' Compared in Timer3_Tick to decide whether the clock text must be rewritten.
         OldTime = Now
 
-        Label12.Text = Format(Now, "ddd dd MMM yyyy - hh:mm:ss")
+        Label12.Text = Format(Now, "ddd dd MMM yyyy - HH:mm:ss")
         LbDotMatrix1.Text = Format(Now, "HH:mm:ss")
         LbDotMatrix2.Text = Format(Now, "dd MMMM yyyy")
         ' Recentred after the text is set, because the width of the date string changes with the

@@ -2,37 +2,31 @@ Partial Public Class Form2
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Shows the update status in Label32. An empty SourceVal gives "NA". A larger available number
+    ''' Shows the update status in Label32. An empty SourceVal gives "NA". A higher available version
     ''' gives "New Version Available" and shows LinkLabel20. Anything else gives "Up-to-date".
     ''' </summary>
     Public Function ChckUpdt(ByVal SourceWeb As Boolean, ByVal SourceVal As String) As Boolean
         If SourceVal <> "" Then
-            Dim CurrentVersion, AvalaibleVersion As String
-            Dim CurrentNumber, AvalaibleNumber As String
+            Dim CurrentVersion(), AvalaibleVersion() As String
+            Dim CurrentNumber, AvalaibleNumber As Double
             Dim L As String
 
             Dim T As Integer
 
-            CurrentVersion = System.Windows.Forms.Application.ProductVersion
-            AvalaibleVersion = SourceVal
-            CurrentNumber = ""
-            AvalaibleNumber = ""
+            CurrentVersion = Split(System.Windows.Forms.Application.ProductVersion, ".")
+            AvalaibleVersion = Split(SourceVal, ".")
 
-            For T = 1 To Len(CurrentVersion)
-                If Mid(CurrentVersion, T, 1) <> "." Then
-                    CurrentNumber = CurrentNumber & Mid(CurrentVersion, T, 1)
-                End If
+            ' Part by part from the left until two parts differ; a missing part counts as 0, so
+            ' 2.0.10 is higher than 2.0.9 and 2.1 higher than 2.0.0.0. Val stops at the first
+            ' character that cannot be part of a number, so "12b3" counts as 12, and an empty
+            ' string counts as 0.
+            For T = 0 To Math.Max(UBound(CurrentVersion), UBound(AvalaibleVersion))
+                CurrentNumber = If(T > UBound(CurrentVersion), 0, Val(Trim(CurrentVersion(T))))
+                AvalaibleNumber = If(T > UBound(AvalaibleVersion), 0, Val(Trim(AvalaibleVersion(T))))
+                If CurrentNumber <> AvalaibleNumber Then Exit For
             Next
 
-            For T = 1 To Len(AvalaibleVersion)
-                If Mid(AvalaibleVersion, T, 1) <> "." Then
-                    AvalaibleNumber = AvalaibleNumber & Mid(AvalaibleVersion, T, 1)
-                End If
-            Next
-
-            ' Val stops at the first character that cannot be part of a number, so "12b3" counts
-            ' as 12, and an empty string counts as 0.
-            If Val(Trim(CurrentNumber)) < Val(Trim(AvalaibleNumber)) Then
+            If CurrentNumber < AvalaibleNumber Then
                 L = "New Version Available"
                 Me.Label32.BackColor = Color.Firebrick
                 Me.Label32.ForeColor = Color.Gold
@@ -44,7 +38,7 @@ Partial Public Class Form2
 
                 Me.LinkLabel20.Visible = True
 
-            ElseIf Val(Trim(CurrentNumber)) >= Val(Trim(AvalaibleNumber)) Then
+            ElseIf CurrentNumber >= AvalaibleNumber Then
                 Me.Label32.BackColor = Color.SteelBlue
                 Me.Label32.ForeColor = Color.Gold
                 Me.Label32.Text = "Up-to-date"

@@ -274,50 +274,51 @@ Partial Public Class Form2
         TreeView2.Nodes(1).Nodes.Clear()
         TreeView2.Nodes(2).Nodes.Clear()
         ' Only the first Win32_Processor instance is shown; any further processors are ignored.
-        mocEnum.MoveNext()
+        If mocEnum.MoveNext() Then
 
 
-        TreeView2.Nodes(0).Text = "CPU: " & mocEnum.Current.Properties("Caption").Value.ToString
-        ' CurrentClockSpeed is reported in MHz, and L2CacheSize in KB.
-        TreeView2.Nodes(0).Nodes.Add("Speed: " & mocEnum.Current.Properties("CurrentClockSpeed").Value.ToString & " MHz")
-        TreeView2.Nodes(0).Nodes.Add("Description: " & mocEnum.Current.Properties("Description").Value.ToString)
-        TreeView2.Nodes(0).Nodes.Add("ID: " & mocEnum.Current.Properties("DeviceID").Value.ToString)
-        TreeView2.Nodes(0).Nodes.Add("Cache Size: " & mocEnum.Current.Properties("L2CacheSize").Value.ToString & " KB")
-        TreeView2.Nodes(0).Nodes.Add("Manufacturer: " & mocEnum.Current.Properties("Manufacturer").Value.ToString)
-        TreeView2.Nodes(0).Nodes.Add("Name: " & mocEnum.Current.Properties("Name").Value.ToString)
-        Dim TempType As String
-        TempType = mocEnum.Current.Properties("ProcessorType").Value.ToString
-        ' The value is text but is compared with integer cases, so it is converted to a number for
-        ' the match. Codes other than 1 to 4 add no Type node.
-        Select Case TempType
-            Case 1
-                TreeView2.Nodes(0).Nodes.Add("Type: Other")
-            Case 2
-                TreeView2.Nodes(0).Nodes.Add("Type: Unknown")
-            Case 3
-                TreeView2.Nodes(0).Nodes.Add("Type: Central Processor")
-            Case 4
-                TreeView2.Nodes(0).Nodes.Add("Type: Math Processor")
-        End Select
-        TreeView2.Nodes(0).Nodes.Add("Socket: " & mocEnum.Current.Properties("SocketDesignation").Value.ToString)
-        TreeView2.Nodes(0).Nodes.Add("Working Status: " & mocEnum.Current.Properties("Status").Value.ToString)
-        Dim TempMet As String
-        TempMet = mocEnum.Current.Properties("UpgradeMethod").Value.ToString
-        ' Only the listed UpgradeMethod codes add a node; every other code adds nothing.
-        Select Case TempMet
-            Case 4
-                TreeView2.Nodes(0).Nodes.Add("Upgrade Method: ZIF Socket")
-            Case 7
-                TreeView2.Nodes(0).Nodes.Add("Upgrade Method: LIF Socket")
-            Case 8
-                TreeView2.Nodes(0).Nodes.Add("Upgrade Method: Slot 1")
-            Case 9
-                TreeView2.Nodes(0).Nodes.Add("Upgrade Method: Slot 2")
-            Case 10
-                TreeView2.Nodes(0).Nodes.Add("Upgrade Method: 370 Pin Socket")
-            Case 11
-                TreeView2.Nodes(0).Nodes.Add("Upgrade Method: Slot A")
-        End Select
+            TreeView2.Nodes(0).Text = "CPU: " & CStr(mocEnum.Current.Properties("Caption").Value)
+            ' CurrentClockSpeed is reported in MHz, and L2CacheSize in KB.
+            TreeView2.Nodes(0).Nodes.Add("Speed: " & CStr(mocEnum.Current.Properties("CurrentClockSpeed").Value) & " MHz")
+            TreeView2.Nodes(0).Nodes.Add("Description: " & CStr(mocEnum.Current.Properties("Description").Value))
+            TreeView2.Nodes(0).Nodes.Add("ID: " & CStr(mocEnum.Current.Properties("DeviceID").Value))
+            TreeView2.Nodes(0).Nodes.Add("Cache Size: " & CStr(mocEnum.Current.Properties("L2CacheSize").Value) & " KB")
+            TreeView2.Nodes(0).Nodes.Add("Manufacturer: " & CStr(mocEnum.Current.Properties("Manufacturer").Value))
+            TreeView2.Nodes(0).Nodes.Add("Name: " & CStr(mocEnum.Current.Properties("Name").Value))
+            Dim TempType As String
+            TempType = mocEnum.Current.Properties("ProcessorType").Value
+            ' The value is text but is compared with integer cases, so it is converted to a number for
+            ' the match. Codes other than 1 to 4 add no Type node.
+            Select Case TempType
+                Case 1
+                    TreeView2.Nodes(0).Nodes.Add("Type: Other")
+                Case 2
+                    TreeView2.Nodes(0).Nodes.Add("Type: Unknown")
+                Case 3
+                    TreeView2.Nodes(0).Nodes.Add("Type: Central Processor")
+                Case 4
+                    TreeView2.Nodes(0).Nodes.Add("Type: Math Processor")
+            End Select
+            TreeView2.Nodes(0).Nodes.Add("Socket: " & CStr(mocEnum.Current.Properties("SocketDesignation").Value))
+            TreeView2.Nodes(0).Nodes.Add("Working Status: " & CStr(mocEnum.Current.Properties("Status").Value))
+            Dim TempMet As String
+            TempMet = mocEnum.Current.Properties("UpgradeMethod").Value
+            ' Only the listed UpgradeMethod codes add a node; every other code adds nothing.
+            Select Case TempMet
+                Case 4
+                    TreeView2.Nodes(0).Nodes.Add("Upgrade Method: ZIF Socket")
+                Case 7
+                    TreeView2.Nodes(0).Nodes.Add("Upgrade Method: LIF Socket")
+                Case 8
+                    TreeView2.Nodes(0).Nodes.Add("Upgrade Method: Slot 1")
+                Case 9
+                    TreeView2.Nodes(0).Nodes.Add("Upgrade Method: Slot 2")
+                Case 10
+                    TreeView2.Nodes(0).Nodes.Add("Upgrade Method: 370 Pin Socket")
+                Case 11
+                    TreeView2.Nodes(0).Nodes.Add("Upgrade Method: Slot A")
+            End Select
+        End If
 
 
         ' As with the CPU, only the first motherboard device instance is read.
@@ -325,28 +326,30 @@ Partial Public Class Form2
         moc2 = ma2.GetInstances()
         Dim moc2Enum As ManagementObjectCollection.ManagementObjectEnumerator
         moc2Enum = moc2.GetEnumerator()
-        moc2Enum.MoveNext()
+        If moc2Enum.MoveNext() Then
 
-        ' The motherboard root node shows the Caption as it is, with no prefix.
-        TreeView2.Nodes(1).Text = moc2Enum.Current.Properties("Caption").Value.ToString
-        TreeView2.Nodes(1).Nodes.Add("Primary Bus Type: " & moc2Enum.Current.Properties("PrimaryBusType").Value.ToString)
-        TreeView2.Nodes(1).Nodes.Add("Secondary Bus Type: " & moc2Enum.Current.Properties("SecondaryBusType").Value.ToString)
-        TreeView2.Nodes(1).Nodes.Add("System Name: " & moc2Enum.Current.Properties("SystemName").Value.ToString)
+            ' The motherboard root node shows the Caption as it is, with no prefix.
+            TreeView2.Nodes(1).Text = moc2Enum.Current.Properties("Caption").Value
+            TreeView2.Nodes(1).Nodes.Add("Primary Bus Type: " & CStr(moc2Enum.Current.Properties("PrimaryBusType").Value))
+            TreeView2.Nodes(1).Nodes.Add("Secondary Bus Type: " & CStr(moc2Enum.Current.Properties("SecondaryBusType").Value))
+            TreeView2.Nodes(1).Nodes.Add("System Name: " & CStr(moc2Enum.Current.Properties("SystemName").Value))
+        End If
 
         ' Only the first Win32_BIOS instance is read.
         ma3 = New ManagementClass("Win32_BIOS")
         moc3 = ma3.GetInstances()
         Dim moc3Enum As ManagementObjectCollection.ManagementObjectEnumerator
         moc3Enum = moc3.GetEnumerator()
-        moc3Enum.MoveNext()
+        If moc3Enum.MoveNext() Then
 
-        TreeView2.Nodes(2).Text = moc3Enum.Current.Properties("Caption").Value.ToString
-        TreeView2.Nodes(2).Nodes.Add("Description: " & moc3Enum.Current.Properties("Description").Value.ToString)
-        TreeView2.Nodes(2).Nodes.Add("Manufacturer: " & moc3Enum.Current.Properties("Manufacturer").Value.ToString)
-        TreeView2.Nodes(2).Nodes.Add("Name: " & moc3Enum.Current.Properties("Name").Value.ToString)
-        TreeView2.Nodes(2).Nodes.Add("Serial No: " & moc3Enum.Current.Properties("SerialNumber").Value.ToString)
-        TreeView2.Nodes(2).Nodes.Add("Working Status: " & moc3Enum.Current.Properties("Status").Value.ToString)
-        TreeView2.Nodes(2).Nodes.Add("Version: " & moc3Enum.Current.Properties("Version").Value.ToString)
+            TreeView2.Nodes(2).Text = moc3Enum.Current.Properties("Caption").Value
+            TreeView2.Nodes(2).Nodes.Add("Description: " & CStr(moc3Enum.Current.Properties("Description").Value))
+            TreeView2.Nodes(2).Nodes.Add("Manufacturer: " & CStr(moc3Enum.Current.Properties("Manufacturer").Value))
+            TreeView2.Nodes(2).Nodes.Add("Name: " & CStr(moc3Enum.Current.Properties("Name").Value))
+            TreeView2.Nodes(2).Nodes.Add("Serial No: " & CStr(moc3Enum.Current.Properties("SerialNumber").Value))
+            TreeView2.Nodes(2).Nodes.Add("Working Status: " & CStr(moc3Enum.Current.Properties("Status").Value))
+            TreeView2.Nodes(2).Nodes.Add("Version: " & CStr(moc3Enum.Current.Properties("Version").Value))
+        End If
 
 
     End Sub

@@ -52,8 +52,8 @@ Friend Class Form7
 	End Structure 
 	
 	''' <summary>
-	''' Fixed at 100 slots, 0 to 99; currentCounterIdx is the number filled so far and the next free
-	''' slot.
+	''' 100 slots, 0 to 99, to start, one more for each counter added past them; currentCounterIdx
+	''' is the number filled so far and the next free slot.
 	''' </summary>
 	Private Counters(99) As CounterInfo
 	Dim currentCounterIdx As Integer
@@ -62,6 +62,7 @@ Friend Class Form7
 		Dim pdhStatus As PDH_STATUS
 		
 		' The slot is filled and counted whatever status PdhVbAddCounter returns.
+		If currentCounterIdx > UBound(Counters) Then ReDim Preserve Counters(currentCounterIdx)
 		pdhStatus = PdhVbAddCounter(hQuery, strCounterName, Counters(currentCounterIdx).hCounter)
 		Counters(currentCounterIdx).strName = strCounterName
 		currentCounterIdx = currentCounterIdx + 1

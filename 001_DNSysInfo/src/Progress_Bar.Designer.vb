@@ -7,6 +7,7 @@ Partial Class Progress_Bar
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
+            If Not (buffer Is Nothing) Then graph.Dispose() : graph2.Dispose() : buffer.Dispose()
         End If
         MyBase.Dispose(disposing)
     End Sub

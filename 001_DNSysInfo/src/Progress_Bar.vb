@@ -146,7 +146,9 @@ Public Class Progress_Bar
             Select Case m_fillstyle
                 Case fillstyle.Solid
                     graph2.Clear(Me.BackColor)
-                    graph2.FillRectangle(New SolidBrush(m_fill1), rect)
+                    Dim solid As New SolidBrush(m_fill1)
+                    graph2.FillRectangle(solid, rect)
+                    solid.Dispose()
                 Case fillstyle.Gradient
                     graph2.Clear(Me.BackColor)
                     ' LinearGradientBrush throws on a zero-width rectangle, so an empty bar is
@@ -155,6 +157,7 @@ Public Class Progress_Bar
                         Dim gradient As New LinearGradientBrush(rect, m_fill1, m_fill2, LinearGradientMode.ForwardDiagonal)
                         gradient.GammaCorrection = True
                         graph2.FillRectangle(gradient, rect)
+                        gradient.Dispose()
                     End If
             End Select
             If m_showpercent = True Then drawPercent(percent)
@@ -166,8 +169,8 @@ Public Class Progress_Bar
                 graph2.Clear(Me.BackColor)
                 If m_showpercent = True Then
                     drawPercent("0")
-                    graph.DrawImage(buffer, 0, 0)
                 End If
+                graph.DrawImage(buffer, 0, 0)
             Catch ex As Exception
 
             End Try
@@ -175,23 +178,25 @@ Public Class Progress_Bar
     End Sub
     Private Sub drawPercent(ByVal value As String)
         Dim Font As Font = Me.Font
-        Dim size As SizeF = graph.MeasureString(value, Font)
+        Dim size As SizeF = graph.MeasureString(value & "%", Font)
+        Dim brush As New SolidBrush(Me.ForeColor)
         Select Case Me.pnlBar.BorderStyle
             Case System.Windows.Forms.BorderStyle.None
-                graph2.DrawString(value & "%", Me.Font, New SolidBrush(Me.ForeColor), (Me.Width / 2) - (size.Width / 2), (Me.Size.Height / 2) - (size.Height / 2))
+                graph2.DrawString(value & "%", Me.Font, brush, (Me.Width / 2) - (size.Width / 2), (Me.Size.Height / 2) - (size.Height / 2))
             ' The text is moved up 1 pixel for a single border and 2 pixels for a 3D border.
             Case System.Windows.Forms.BorderStyle.FixedSingle
-                graph2.DrawString(value & "%", Me.Font, New SolidBrush(Me.ForeColor), (Me.Width / 2) - (size.Width / 2), (Me.Size.Height / 2) - (size.Height / 2) - 1)
+                graph2.DrawString(value & "%", Me.Font, brush, (Me.Width / 2) - (size.Width / 2), (Me.Size.Height / 2) - (size.Height / 2) - 1)
             Case System.Windows.Forms.BorderStyle.Fixed3D
-                graph2.DrawString(value & "%", Me.Font, New SolidBrush(Me.ForeColor), (Me.Width / 2) - (size.Width / 2), (Me.Size.Height / 2) - (size.Height / 2) - 2)
+                graph2.DrawString(value & "%", Me.Font, brush, (Me.Width / 2) - (size.Width / 2), (Me.Size.Height / 2) - (size.Height / 2) - 2)
         End Select
+        brush.Dispose()
     End Sub
 
 #End Region
 
     Private Sub Progress_Bar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Output drawn through this object is not kept by the panel and lasts only until the panel
-        ' next repaints.
+        ' Output drawn through this object is not kept by the panel; pnlBar_Paint draws the buffer
+        ' again when the panel repaints.
         Me.graph = Me.pnlBar.CreateGraphics
         ' The buffer keeps the panel's size at load time, even though the anchored panel resizes
         ' with the control.
@@ -204,7 +209,7 @@ Public Class Progress_Bar
 
 
     Private Sub pnlBar_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlBar.Paint
-
+        e.Graphics.DrawImage(buffer, 0, 0)
     End Sub
 
 End Class

@@ -149,11 +149,12 @@ int GetDiskFreeSpaceEx(const char *root, long long *available, long long *capaci
 
 /* ---------------------------------------------------------------- PDH */
 
-enum kind { CPU0_TIME, PROCESSES, THREADS, COMMITTED, CONTEXT_SWITCHES };
+enum kind { CPU0_TIME, CPU_TOTAL_TIME, PROCESSES, THREADS, COMMITTED, CONTEXT_SWITCHES };
 
 /* The counter paths that this stand-in computes, with PDH's detail level of each. */
 static const struct { const char *path; enum kind kind; int rate, detail; } known[] = {
     {"\\Processor(0)\\% Processor Time", CPU0_TIME, 1, PERF_DETAIL_NOVICE},
+    {"\\Processor(_Total)\\% Processor Time", CPU_TOTAL_TIME, 1, PERF_DETAIL_NOVICE},
     {"\\System\\Processes", PROCESSES, 0, PERF_DETAIL_NOVICE},
     {"\\Process(_total)\\Thread Count", THREADS, 0, PERF_DETAIL_ADVANCED},
     {"\\Memory\\Committed Bytes", COMMITTED, 0, PERF_DETAIL_NOVICE},
@@ -210,9 +211,10 @@ static sample read_sample(enum kind kind)
     DIR *d;
     struct dirent *e;
     switch (kind) {
-    case CPU0_TIME: {
+    case CPU0_TIME:
+    case CPU_TOTAL_TIME: {
         /* user nice system idle iowait irq softirq steal: busy time over all time. */
-        int i, n = proc_stat("cpu0", v, 8);
+        int i, n = proc_stat(kind == CPU0_TIME ? "cpu0" : "cpu", v, 8);
         for (i = 0; i < n; i++) s.base += v[i];
         s.value = s.base - v[3] - v[4];
         break;
@@ -304,7 +306,7 @@ double PdhVbGetDoubleCounterValue(int hCounter, int *status)
     db = counters[hCounter].cur.base - counters[hCounter].prev.base;
     if (counters[hCounter].collections < 2 || db <= 0) { *status = PDH_CSTATUS_INVALID_DATA; return 0; }
     *status = PDH_CSTATUS_VALID_DATA;
-    return known[counters[hCounter].known].kind == CPU0_TIME ? 100.0 * dv / db : dv / db;
+    return known[counters[hCounter].known].kind <= CPU_TOTAL_TIME ? 100.0 * dv / db : dv / db;
 }
 
 /*

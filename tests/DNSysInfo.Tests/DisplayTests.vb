@@ -23,6 +23,19 @@ Public Class DisplayTests
             Assert.True(f.PB1.Show_Percent And f.PB2.Show_Percent)
             Assert.Equal(DNCol(DBPB2Color, Tier(f.PB2.Value)), f.PB2.Gradient_Fill_2)
 
+            ' One core kept busy counts as its share of all the cores, whichever core it is.
+            Dim busy As Process = Process.Start(New ProcessStartInfo("taskset", "-c " & (Environment.ProcessorCount - 1) & " sh -c ""while :; do :; done""") With {.UseShellExecute = False})
+            Try
+                Pump(2.5)
+                Assert.InRange(f.PB1.Value, 100 \ Environment.ProcessorCount - 5, 100)
+            Finally
+                busy.Kill()
+            End Try
+            ' A repaint of the bar's panel draws the bar again.
+            Dim shot As New Bitmap(f.PB1.pnlBar.Width, f.PB1.pnlBar.Height)
+            f.PB1.pnlBar.DrawToBitmap(shot, New Rectangle(Point.Empty, shot.Size))
+            Assert.NotEqual(f.PB1.BackColor.ToArgb(), shot.GetPixel(1, 1).ToArgb())
+
             ' A tenth of the memory, touched, raises the RAM bar within a refresh or two.
             Dim before As Integer = f.PB2.Value
             Dim blocks As New List(Of Byte())

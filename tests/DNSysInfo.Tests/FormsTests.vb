@@ -58,6 +58,13 @@ Public Class FormsTests
                           End Sub)
             Assert.Equal("True", Setting("NewVersion"))
             InSettings(f, Sub(s) Assert.Equal("New Version Available", s.Label32.Text))
+            ' The daily check compares the same way, part by part: 2.1 is newer than 2.0.0, 1.9.9.9 is not.
+            Dim daily As New List(Of Boolean)
+            For Each available As String In {"2.1", "1.9.9.9"}
+                IO.File.WriteAllText(IO.Path.Combine(Updates, "monitor", "version.log"), available)
+                daily.Add(f.CheckUpdt())
+            Next
+            Assert.Equal({True, False}, daily)
             IO.File.WriteAllText(IO.Path.Combine(Updates, "sysmonitor", "version.log"), ProgramVersion)
             InSettings(f, Sub(s)
                               CallPrivate(s, "LinkLabel4_LinkClicked", s.LinkLabel4, Click(s.LinkLabel4))
@@ -74,19 +81,19 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Public Sub VersionsAreComparedAsNumbersWithoutDots()
+    Public Sub VersionsAreComparedPartByPart()
         Reset()
         Dim f As Form1 = StartDisplay()
         Try
             Dim results As New List(Of String)
             InSettings(f, Sub(s)
-                              For Each available As String In {"", "2.0.0", "2.0.1", "1.9.9b", "2.0.0.1", "2.1"}
+                              For Each available As String In {"", "2.0.0", "2.0.1", "1.9.9b", "2.0.0.1", "2.1", "1.10.0", "2.0"}
                                   s.ChckUpdt(True, available)
                                   results.Add(s.Label32.Text)
                               Next
                           End Sub)
-            ' 200 against 200, 201, 199 (Val stops at "b"), 2001 and 21.
-            Assert.Equal({"NA", "Up-to-date", "New Version Available", "Up-to-date", "New Version Available", "Up-to-date"}, results)
+            ' 2.0.0 against 2.0.0, 2.0.1, 1.9.9 (Val stops at "b"), 2.0.0.1, 2.1, 1.10.0 and 2.0 (2.0.0).
+            Assert.Equal({"NA", "Up-to-date", "New Version Available", "Up-to-date", "New Version Available", "New Version Available", "Up-to-date", "Up-to-date"}, results)
         Finally
             Finish(f)
         End Try

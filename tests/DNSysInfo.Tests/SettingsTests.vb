@@ -131,6 +131,8 @@ Public Class SettingsTests
                               Next
                               Assert.Contains("Computer Name: " & Environment.MachineName, items)
                               Assert.Contains("/", items)
+                              ' A drive whose root is missing (no media) keeps its queried type.
+                              Assert.Equal(DriveInfo.CDrive.eDriveTypes.No_Root, DriveInfo.CDriveInfo.GetDriveInfo("/no/media/").DriveType)
                               Assert.StartsWith("CPU: ", s.TreeView2.Nodes(0).Text)
                               Assert.StartsWith("Motherboard", s.TreeView2.Nodes(1).Text)
                               Assert.True(s.TreeView2.Nodes(2).Nodes.Count = 6)

@@ -166,7 +166,7 @@ Public Class CDriveInfo
             'with all the data we need for the 
             'particular drive
 
-            GetDriveInfo = New CDrive(DriveLetter)
+            GetDriveInfo = New CDrive(DriveLetter, iType)
         End If
 
 
@@ -232,7 +232,7 @@ Public Class CDrive
         'We will go from high TB first, then
         'GB, then MB then KB
 
-        If Value > dValue Then
+        If Value >= dValue Then
             'It's a TB
 
             Value = Value / dValue
@@ -240,7 +240,7 @@ Public Class CDrive
             Value = Math.Round(Value, 2)
             Return Value.ToString & " TB"
 
-        ElseIf Value > dValue / iThousand And _
+        ElseIf Value >= dValue / iThousand And _
                                     Value < dValue Then
             'It's a GB
 
@@ -249,7 +249,7 @@ Public Class CDrive
             Value = Math.Round(Value, 2)
             Return Value.ToString & " GB"
 
-        ElseIf Value > dValue / Math.Pow(iThousand, 2) _
+        ElseIf Value >= dValue / Math.Pow(iThousand, 2) _
                     And Value < dValue / iThousand Then
             'It's a MB
 
@@ -258,7 +258,7 @@ Public Class CDrive
             Value = Math.Round(Value, 2)
             Return Value.ToString & " MB"
 
-        ElseIf Value > iThousand And _
+        ElseIf Value >= iThousand And _
                 Value < dValue / Math.Pow(iThousand, 2) Then
             'it's a KB
 
@@ -388,10 +388,10 @@ Public Class CDrive
     End Sub
 
     ''' <summary>
-    ''' Serial number and file system stay empty, and DriveType stays 0, which has no name in
-    ''' eDriveTypes.
+    ''' Serial number and file system stay empty. DriveType is the queried type, or 0, which has no
+    ''' name in eDriveTypes, when none is given.
     ''' </summary>
-    Public Sub New(ByVal Letter As String)
+    Public Sub New(ByVal Letter As String, Optional ByVal sDriveType As eDriveTypes = 0)
         'Create a new instance of the drive class
         'with the desired data
         'This is the version of this procedure for when
@@ -406,6 +406,7 @@ Public Class CDrive
         m_dCapacity.Text = Me.ConvertFreeBytes(0)
         m_dFreeSpace.Number = 0
         m_dFreeSpace.Text = Me.ConvertFreeBytes(0)
+        m_sDriveType = sDriveType
 
     End Sub
 
