@@ -297,6 +297,7 @@ int PdhCollectQueryData(int hQuery)
 double PdhVbGetDoubleCounterValue(int hCounter, int *status)
 {
     double dv, db;
+    enum kind kind;
     if (hCounter <= 0 || hCounter > counterCount || !counters[hCounter].query) { *status = PDH_INVALID_HANDLE; return 0; }
     if (!known[counters[hCounter].known].rate) {
         *status = counters[hCounter].collections ? PDH_CSTATUS_VALID_DATA : PDH_CSTATUS_INVALID_DATA;
@@ -306,7 +307,8 @@ double PdhVbGetDoubleCounterValue(int hCounter, int *status)
     db = counters[hCounter].cur.base - counters[hCounter].prev.base;
     if (counters[hCounter].collections < 2 || db <= 0) { *status = PDH_CSTATUS_INVALID_DATA; return 0; }
     *status = PDH_CSTATUS_VALID_DATA;
-    return known[counters[hCounter].known].kind <= CPU_TOTAL_TIME ? 100.0 * dv / db : dv / db;
+    kind = known[counters[hCounter].known].kind;
+    return kind == CPU0_TIME || kind == CPU_TOTAL_TIME ? 100.0 * dv / db : dv / db;
 }
 
 /*
