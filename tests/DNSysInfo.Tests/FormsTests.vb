@@ -75,8 +75,8 @@ Public Class FormsTests
                               Assert.Equal("NA", s.Label32.Text)
                           End Sub)
         Finally
-            If Not server.HasExited Then server.Kill()
             Finish(f)
+            If Not server.HasExited Then server.Kill()
         End Try
     End Sub
 
@@ -116,8 +116,8 @@ Public Class FormsTests
             Assert.True(Pump(75, Function() messages.Count = 1 AndAlso Not DNMessDisplayed), "no update message")
             Assert.Equal(DNUpdateTime & "|QUANEDEX Sys Info Message|An update is available" & vbCrLf & "Check on" & vbCrLf & "http://updates.example/", messages(0))
         Finally
-            server.Kill()
             Finish(f)
+            server.Kill()
         End Try
     End Sub
 
@@ -168,7 +168,7 @@ Public Class FormsTests
     <Fact>
     Public Sub AnEmailReachesTheSmtpServerAndAFailureKeepsTheMessage()
         Reset()
-        Dim smtp As Process = Serve(25, "/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:25")
+        Dim smtp As Process = Serve(25, "/usr/bin/python3", "-u -m aiosmtpd -n -l 127.0.0.1:25")
         Dim f As Form1 = StartDisplay()
         Try
             Dim send = Sub(server As String, text As String)
@@ -203,14 +203,15 @@ Public Class FormsTests
             Assert.Equal("", DNOldMail)
             Assert.Equal("user@mail.example", Setting("DNMailAddress"))
             smtp.Kill()
+            smtp.WaitForExit()
             Dim printed As String = smtp.StandardOutput.ReadToEnd()
             Assert.Contains("From: user@mail.example", printed)
             Assert.Contains("To: author@software.example", printed)
             Assert.Contains("Hello from the tray", printed)
             Assert.Contains("Not sent", printed)
         Finally
-            If Not smtp.HasExited Then smtp.Kill()
             Finish(f)
+            If Not smtp.HasExited Then smtp.Kill()
         End Try
     End Sub
 
