@@ -1,10 +1,10 @@
 Partial Public Class Form5
-    Dim Hauteur As Integer
+    Dim FadeInOpacity As Integer
     Dim DureeMess As Integer = 0
     ''' <summary>
     ''' Starts at 95 so the fade-out begins at the opacity the fade-in ended on.
     ''' </summary>
-    Dim Eteidr As Integer = 95 'close counter
+    Dim FadeOutOpacity As Integer = 95 'close counter
     Private MovingAl As Boolean = False
     Dim mouseOffset As Point
     Dim isMouseDown As Boolean = False
@@ -65,7 +65,7 @@ Partial Public Class Form5
         End If
 
         ' Fade-in runs 0 to 95 in steps of 0.01 opacity, one step per 10 ms Timer1 tick.
-        Hauteur = 0
+        FadeInOpacity = 0
         Timer1.Enabled = True
 
         Application.DoEvents()
@@ -100,8 +100,8 @@ Partial Public Class Form5
         DNForm2Visible = True
         InitializingDN = True
 
-        Dim Form2 As New DN_Sys_Info.Form2()
-        Form2.ShowDialog()
+        Dim FrmSettings As New Form2()
+        FrmSettings.ShowDialog()
 
         DNForm2Visible = False
         DNFrmSettingsCVisible = False
@@ -122,12 +122,12 @@ EndRClick:
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Hauteur += 1
-        Opacity = Hauteur / 100
+        FadeInOpacity += 1
+        Opacity = FadeInOpacity / 100
         Application.DoEvents()
 
         ' Stops at 0.95 opacity, the same level the fade-out starts from.
-        If Hauteur = 95 Then
+        If FadeInOpacity = 95 Then
             Timer1.Enabled = False
             ' Alert icon blinking starts only once an alert is fully shown.
             If DNMessageType = 2 Then
@@ -170,11 +170,11 @@ EndRClick:
         ' Set again so the notice cannot be dragged while it fades out.
         DNDrawingAlert = True
 
-        Eteidr -= 1
-        Opacity = Eteidr / 100
+        FadeOutOpacity -= 1
+        Opacity = FadeOutOpacity / 100
         Application.DoEvents()
         ' Closes at 0.01 opacity, the same opacity the form starts at.
-        If Eteidr <= 1 Then
+        If FadeOutOpacity <= 1 Then
             Timer3.Enabled = False
             Timer4.Enabled = False
             DNDrawingAlert = False
