@@ -135,8 +135,7 @@ LinkLabel18_LinkClicked_err:
         TextBox1.Focus()
         ' Any failure to start the browser is ignored, and the form closes either way.
         On Error Resume Next
-        Dim strUri As String = CType(e.Link.LinkData, String)
-        strUri = "http://vendor-site.example/"
+        Dim strUri As String = "http://vendor-site.example/"
         Process.Start(strUri)
         Me.Close()
     End Sub
@@ -239,29 +238,25 @@ LinkLabel18_LinkClicked_err:
         lstProc.Items.Add("[Processor]")
         lstProc.Items.Add("")
         ' Processor Speed
-        Dim det As New System.Management.ManagementObjectSearcher("Select Family,caption,MaxClockSpeed,L2CacheSize,L2CacheSpeed, CurrentVoltage from Win32_processor")
-        Dim col6 As System.Management.ManagementObjectCollection = det.Get()
-        Dim fam As String
+        Dim processorQuery As New System.Management.ManagementObjectSearcher("Select Family,caption,MaxClockSpeed,L2CacheSize,L2CacheSpeed, CurrentVoltage from Win32_processor")
+        Dim processors As System.Management.ManagementObjectCollection = processorQuery.Get()
+        Dim processorType As String
         Dim clock As String
         Dim CachSpe As String
         Dim CacheSi As String
         Dim proVol As String
         ' Each pass overwrites the same strings, so with several processors only the last one
         ' returned is listed. With no rows, the labels below print with nothing after them.
-        For Each moj As System.Management.ManagementObject In col6
-            fam = moj("caption").ToString
+        For Each processor As System.Management.ManagementObject In processors
+            processorType = processor("caption").ToString
             ' A WMI property that comes back null converts to 0 through CType, so missing cache
             ' speed, cache size or voltage shows as "0" rather than failing.
-            Dim typid As UInt32 = CType(moj("MaxClockSpeed"), UInt32)
-            clock = typid.ToString & " MHz"
-            typid = CType(moj("L2CacheSpeed"), UInt32)
-            CachSpe = typid.ToString
-            typid = CType(moj("L2CacheSize"), UInt32)
-            CacheSi = typid.ToString & " Kb"
-            Dim pvalue As UInt16 = CType(moj("CurrentVoltage"), UInt16)
-            proVol = pvalue.ToString
+            clock = CType(processor("MaxClockSpeed"), UInt32).ToString & " MHz"
+            CachSpe = CType(processor("L2CacheSpeed"), UInt32).ToString
+            CacheSi = CType(processor("L2CacheSize"), UInt32).ToString & " Kb"
+            proVol = CType(processor("CurrentVoltage"), UInt16).ToString
         Next
-        lstProc.Items.Add("Processor Type : " & fam)
+        lstProc.Items.Add("Processor Type : " & processorType)
         lstProc.Items.Add("Processor Clock : " & clock)
         lstProc.Items.Add("Processor Cache Size L2: " & CacheSi)
         lstProc.Items.Add("Processor Cache Speed L2: " & CachSpe)
@@ -271,7 +266,6 @@ LinkLabel18_LinkClicked_err:
         lstProc.Items.Add("")
         'List All drives
         Dim cDrv As DriveInfo.CDrive
-        Dim i As Int32
         For Each cDrv In cDi.Drives
             lstProc.Items.Add(cDrv.DriveLetter.ToString)
             ' Compares the result of the string test with False, so any type whose text is not "0"
@@ -284,75 +278,63 @@ LinkLabel18_LinkClicked_err:
             lstProc.Items.Add("Free Space: " & cDrv.FreeSpace.Text.ToString)
             lstProc.Items.Add("Serial Number: " & cDrv.SerialNumber.ToString)
             lstProc.Items.Add("")
-            i = i + 1
         Next cDrv    'Loop
         lstProc.Items.Add("[Shared Folders]")
         lstProc.Items.Add("")
-        Dim det2 As New System.Management.ManagementObjectSearcher("Select Name FROM Win32_Share")
-        Dim col4 As System.Management.ManagementObjectCollection = det2.Get()
-        For Each mo As System.Management.ManagementObject In col4
-            lstProc.Items.Add("Share = " & mo("Name").ToString)
+        Dim shareQuery As New System.Management.ManagementObjectSearcher("Select Name FROM Win32_Share")
+        Dim shares As System.Management.ManagementObjectCollection = shareQuery.Get()
+        For Each share As System.Management.ManagementObject In shares
+            lstProc.Items.Add("Share = " & share("Name").ToString)
         Next
         lstProc.Items.Add("")
         lstProc.Items.Add("[CD/DVD-Rom]")
         lstProc.Items.Add("")
         'CD-Drive Info Gathering
-        Dim det3 As New System.Management.ManagementObjectSearcher("Select Name,Status,MediaLoaded,MaxMediaSize,Capabilities,MaximumComponentLength,NeedsCleaning from Win32_CDROMDrive")
+        Dim cdromQuery As New System.Management.ManagementObjectSearcher("Select Name,Status,MediaLoaded,MaxMediaSize,Capabilities,MaximumComponentLength,NeedsCleaning from Win32_CDROMDrive")
         ' Prefix used only for capability codes 2 to 12. Codes 0 and 1 print bare.
         Dim cdTxt As String = "Your device may support "
-        Dim i_Cap As Int32
-        Dim col As System.Management.ManagementObjectCollection = det3.Get()
-        For Each cdc As System.Management.ManagementObject In col
-            lstProc.Items.Add("CdRom : " & cdc("Name"))
-            lstProc.Items.Add("CdRom Status : " & cdc("Status"))
-            lstProc.Items.Add("CdRom in the drive : " & cdc("MediaLoaded"))
-            Dim lpf As UInt32 = CType(cdc("MaximumComponentLength"), UInt32)
-            lstProc.Items.Add("CdRom Component Length Max: " & lpf.ToString)
-            Dim my_cdCap As Array = cdc("Capabilities")
-            i_Cap = my_cdCap.Length
-            Dim picap As Int16
+        Dim cdroms As System.Management.ManagementObjectCollection = cdromQuery.Get()
+        For Each cdrom As System.Management.ManagementObject In cdroms
+            lstProc.Items.Add("CdRom : " & cdrom("Name"))
+            lstProc.Items.Add("CdRom Status : " & cdrom("Status"))
+            lstProc.Items.Add("CdRom in the drive : " & cdrom("MediaLoaded"))
+            lstProc.Items.Add("CdRom Component Length Max: " & CType(cdrom("MaximumComponentLength"), UInt32).ToString)
+            Dim capabilities As Array = cdrom("Capabilities")
+            Dim index As Int16
             ' An empty Capabilities array gives a loop from 0 to -1, so nothing is added. Codes
             ' above 12 match no line and add nothing.
-            For picap = 0 To CShort(CInt(i_Cap) - 1)
-                Dim numb As Object = CType(my_cdCap.GetValue(picap), Object)
-                Dim type As UInt16 = CType(numb, UInt16)
-                Dim xf As String = type.ToString
-                If xf = CStr(0) Then lstProc.Items.Add("Unknown") : Continue For
-                If xf = CStr(1) Then lstProc.Items.Add("Other") : Continue For
-                If xf = CStr(2) Then lstProc.Items.Add(cdTxt & "Sequential Access") : Continue For
-                If xf = CStr(3) Then lstProc.Items.Add(cdTxt & "Random Access ") : Continue For
-                If xf = CStr(4) Then lstProc.Items.Add(cdTxt & "Supports Writing") : Continue For
-                If xf = CStr(5) Then lstProc.Items.Add(cdTxt & "Encryption ") : Continue For
-                If xf = CStr(6) Then lstProc.Items.Add(cdTxt & "Compression ") : Continue For
-                If xf = CStr(7) Then lstProc.Items.Add(cdTxt & "Supports Removable Media ") : Continue For
-                If xf = CStr(8) Then lstProc.Items.Add(cdTxt & "Manual Cleaning ") : Continue For
-                If xf = CStr(9) Then lstProc.Items.Add(cdTxt & "Automatic Cleaning ") : Continue For
-                If xf = CStr(10) Then lstProc.Items.Add(cdTxt & "SMART Notification ") : Continue For
-                If xf = CStr(11) Then lstProc.Items.Add(cdTxt & "Supports Dual-sided Media ") : Continue For
-                If xf = CStr(12) Then lstProc.Items.Add(cdTxt & "Predismount Eject Not Required ") : Continue For
+            For index = 0 To CShort(capabilities.Length - 1)
+                Dim capability As UInt16 = CType(capabilities.GetValue(index), UInt16)
+                If capability = 0 Then lstProc.Items.Add("Unknown") : Continue For
+                If capability = 1 Then lstProc.Items.Add("Other") : Continue For
+                If capability = 2 Then lstProc.Items.Add(cdTxt & "Sequential Access") : Continue For
+                If capability = 3 Then lstProc.Items.Add(cdTxt & "Random Access ") : Continue For
+                If capability = 4 Then lstProc.Items.Add(cdTxt & "Supports Writing") : Continue For
+                If capability = 5 Then lstProc.Items.Add(cdTxt & "Encryption ") : Continue For
+                If capability = 6 Then lstProc.Items.Add(cdTxt & "Compression ") : Continue For
+                If capability = 7 Then lstProc.Items.Add(cdTxt & "Supports Removable Media ") : Continue For
+                If capability = 8 Then lstProc.Items.Add(cdTxt & "Manual Cleaning ") : Continue For
+                If capability = 9 Then lstProc.Items.Add(cdTxt & "Automatic Cleaning ") : Continue For
+                If capability = 10 Then lstProc.Items.Add(cdTxt & "SMART Notification ") : Continue For
+                If capability = 11 Then lstProc.Items.Add(cdTxt & "Supports Dual-sided Media ") : Continue For
+                If capability = 12 Then lstProc.Items.Add(cdTxt & "Predismount Eject Not Required ") : Continue For
             Next
             lstProc.Items.Add("")
         Next
         lstProc.Items.Add("[HDD]")
         lstProc.Items.Add("")
         'Disk drive information
-        Dim det4 As New System.Management.ManagementObjectSearcher("Select InterfaceType,BytesPerSector,Size,Partitions,Manufacturer from Win32_DiskDrive")
-        Dim col7 As System.Management.ManagementObjectCollection = det4.Get()
-        For Each mozz As System.Management.ManagementObject In col7
-            lstProc.Items.Add("Disk Type : " & mozz("InterfaceType"))
-            ' The UInt32 from WMI is widened to Long only for display.
-            Dim Byps As Long = CType(mozz("BytesPerSector"), UInt32)
-            lstProc.Items.Add("Bytes per sector : " & Byps.ToString)
-            Dim compunax As UInt32 = CType(mozz("Partitions"), UInt32)
-            Dim cSize As String = compunax.ToString
-            lstProc.Items.Add("Partition(s) : " & cSize)
-            lstProc.Items.Add("Manufacturer(s) : " & mozz("Manufacturer"))
-            Dim corep As UInt64 = CType(mozz("Size"), UInt64)
-            Dim sizbyte As String = corep.ToString
+        Dim diskQuery As New System.Management.ManagementObjectSearcher("Select InterfaceType,BytesPerSector,Size,Partitions,Manufacturer from Win32_DiskDrive")
+        Dim disks As System.Management.ManagementObjectCollection = diskQuery.Get()
+        For Each disk As System.Management.ManagementObject In disks
+            lstProc.Items.Add("Disk Type : " & disk("InterfaceType"))
+            lstProc.Items.Add("Bytes per sector : " & CType(disk("BytesPerSector"), UInt32).ToString)
+            lstProc.Items.Add("Partition(s) : " & CType(disk("Partitions"), UInt32).ToString)
+            lstProc.Items.Add("Manufacturer(s) : " & disk("Manufacturer"))
             ' Bytes to binary gigabytes with at most two decimals. Example: 500107862016 /
             ' 1073741824 gives "465.76".
-            sizbyte = Format(CDbl(sizbyte) / (1024 * 1024 * 1024), "####.##")
-            lstProc.Items.Add("Size : " & sizbyte & " GB")
+            Dim sizeGB As String = Format(CType(disk("Size"), UInt64) / (1024 * 1024 * 1024), "####.##")
+            lstProc.Items.Add("Size : " & sizeGB & " GB")
             lstProc.Items.Add(" ")
         Next
 
@@ -363,7 +345,6 @@ LinkLabel18_LinkClicked_err:
         lstProc.Items.Add("Total Running Processes: " & TotProcss)
         lstProc.Items.Add("Running Processes List: ")
         lstProc.Items.Add("")
-        Dim ps As New Process
         Dim oneProcess As Process
         ' A snapshot taken once. A program with several instances appears once per instance.
         For Each oneProcess In Process.GetProcesses
