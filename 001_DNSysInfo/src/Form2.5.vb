@@ -8,12 +8,11 @@ Partial Public Class Form2
 	Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim MyModelQuery As New ManagementObjectSearcher("Select MemoryType,Capacity  from Win32_PhysicalMemory")
 		Dim PhysicalMemory As ManagementObject
-		Dim ValName As Integer
-		Dim NTemp As Long
-        Dim Cmd As Microsoft.Win32.RegistryKey, Tempt As String
-        Dim NTemp1 As String
-        Dim NTemp2 As UShort
-        Dim NTemp3 As ULong
+		Dim UpTime As Integer
+        Dim Cmd As Microsoft.Win32.RegistryKey, MemoryTotal As String
+        Dim MemoryType As String
+        Dim MemoryTypeCode As UShort
+        Dim Capacity As ULong
         ' Under Mono, showing the form again after a declined reset runs Load again: it keeps its place.
         If AffAvail Then Exit Sub
         ' Parks the form off-screen to the left while it loads; Timer2_Tick later centres it and
@@ -30,49 +29,48 @@ Partial Public Class Form2
 		System.Windows.Forms.Application.DoEvents()
 		InitializingDN = False
 
-        ' NTemp1 keeps the type of the last module returned. If the query returns no rows, it
+        ' MemoryType keeps the type of the last module returned. If the query returns no rows, it
         ' stays Nothing and Label22 is left empty.
         For Each PhysicalMemory In MyModelQuery.Get()
-            NTemp3 = PhysicalMemory.Item("Capacity")
-            NTemp = CLng(NTemp3.ToString())
+            Capacity = PhysicalMemory.Item("Capacity")
 
-            NTemp2 = PhysicalMemory.Item("MemoryType")
-            NTemp1 = NTemp2.ToString()
+            MemoryTypeCode = PhysicalMemory.Item("MemoryType")
+            MemoryType = MemoryTypeCode.ToString()
             ' Win32_PhysicalMemory MemoryType codes. Any code not listed here is shown as its
             ' number.
-            Select Case NTemp1
+            Select Case MemoryType
                 Case CStr(0)
-                    NTemp1 = "Unknown"
+                    MemoryType = "Unknown"
                 Case CStr(2)
-                    NTemp1 = "DRAM"
+                    MemoryType = "DRAM"
                 Case CStr(5)
-                    NTemp1 = "EDO"
+                    MemoryType = "EDO"
                 Case CStr(17)
-                    NTemp1 = "SDRAM"
+                    MemoryType = "SDRAM"
                 Case CStr(19)
-                    NTemp1 = "RDRAM"
+                    MemoryType = "RDRAM"
                 Case CStr(20)
-                    NTemp1 = "DDR"
+                    MemoryType = "DDR"
             End Select
 
         Next PhysicalMemory
 
         'MEMORY
-        Tempt = CStr(WMICLASS.MEMORYTOTAL)
+        MemoryTotal = CStr(WMICLASS.MEMORYTOTAL)
 
-        Tempt = CStr(CDbl(Tempt) / 1024)
-        Tempt = Tempt.Substring(0, 3)
+        MemoryTotal = CStr(CDbl(MemoryTotal) / 1024)
+        MemoryTotal = MemoryTotal.Substring(0, 3)
 
-        Label22.Text = NTemp1
+        Label22.Text = MemoryType
         ' Each division is assigned to an Integer, so every step rounds to the nearest whole
         ' number. For example, a TickCount of 9,000,000 gives 9000 s, then 150 min, then 2.5,
         ' which rounds to 2 hours. TickCount is read unsigned, as the system counts it, so it does
         ' not turn negative after 24.9 days.
-        ValName = (System.Environment.TickCount And &HFFFFFFFFL) / 1000
+        UpTime = (System.Environment.TickCount And &HFFFFFFFFL) / 1000
         'hours
-        ValName = ValName / 60
-        ValName = ValName / 60
-        Label35.Text = CStr(ValName) & " hr(s)"
+        UpTime = UpTime / 60
+        UpTime = UpTime / 60
+        Label35.Text = CStr(UpTime) & " hr(s)"
 
 
         Label48.Text = System.Environment.UserName

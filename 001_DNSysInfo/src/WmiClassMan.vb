@@ -39,9 +39,9 @@ Public Class WmiClassMan
     End Sub
 
     ''' <summary>
-    ''' Returns the operating-system name, not the machine name.
+    ''' Returns the operating-system name.
     ''' </summary>
-    Public ReadOnly Property ComputerName()
+    Public ReadOnly Property OSName()
         Get
             Return g_OSNAME
         End Get
