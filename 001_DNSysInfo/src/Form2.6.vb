@@ -238,9 +238,9 @@ Partial Public Class Form2
                                 MessageBoxDefaultButton.Button2, _
                                 MessageBoxOptions.ServiceNotification)
         Application.DoEvents()
-        ' The value 6 is DialogResult.Yes. Any other answer, including closing the box, leaves
-        ' every setting untouched and returns to Timer4_Tick.
-        If quest <> 6 Then Exit Sub
+        ' Any answer but Yes, including closing the box, leaves every setting untouched and
+        ' returns to Timer4_Tick.
+        If quest <> Windows.Forms.DialogResult.Yes Then Exit Sub
         ' Valide apres le click
         Me.Visible = False
         ' Ne controle pas les erreurs et continue
@@ -325,9 +325,8 @@ Partial Public Class Form2
                                                MessageBoxIcon.Exclamation, _
                                                MessageBoxDefaultButton.Button2, _
                                                MessageBoxOptions.ServiceNotification)
-        ' The value 6 is DialogResult.Yes. Any other answer returns without changing the
-        ' colours.
-        If quest <> 6 Then Exit Sub
+        ' Any answer but Yes returns without changing the colours.
+        If quest <> Windows.Forms.DialogResult.Yes Then Exit Sub
         Me.Visible = False
         ' The same three values are written to the registry after the deletes, and that write
         ' does not depend on DNSaveSettings. The restarted instance therefore reads them
@@ -700,9 +699,7 @@ Partial Public Class Form2
             Dim myWebClient As New Net.WebClient()
             ' Download les donnees
             FileData = myWebClient.DownloadData(Adresse)
-            ' Remplir la variable de chaîne
-            Adresse = System.Text.Encoding.ASCII.GetString(FileData)
-            ChckUpdt(True, Adresse)
+            ChckUpdt(True, System.Text.Encoding.ASCII.GetString(FileData))
         Catch
             Label32.BackColor = Color.DimGray
             Label32.ForeColor = Color.DeepSkyBlue

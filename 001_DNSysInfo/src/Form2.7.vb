@@ -9,7 +9,6 @@ Partial Public Class Form2
         If SourceVal <> "" Then
             Dim CurrentVersion(), AvalaibleVersion() As String
             Dim CurrentNumber, AvalaibleNumber As Double
-            Dim L As String
 
             Dim T As Integer
 
@@ -27,10 +26,9 @@ Partial Public Class Form2
             Next
 
             If CurrentNumber < AvalaibleNumber Then
-                L = "New Version Available"
                 Me.Label32.BackColor = Color.Firebrick
                 Me.Label32.ForeColor = Color.Gold
-                Me.Label32.Text = L
+                Me.Label32.Text = "New Version Available"
                 NewVersion = True
 
                 ' NewVersion is stored even when DNSaveSettings is False.
@@ -131,10 +129,7 @@ Partial Public Class Form2
     Private Sub LinkLabel7_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel7.LinkClicked
         Me.TextBox1.Focus()
         ' The dialog opens on the current colour, rebuilt from the stored ARGB integer.
-        Dim c As New System.Drawing.Color
-        c = System.Drawing.Color.FromArgb(DNBarsColor)
-
-        ColorDialog1.Color = c
+        ColorDialog1.Color = System.Drawing.Color.FromArgb(DNBarsColor)
 
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
@@ -152,10 +147,7 @@ Partial Public Class Form2
 
     Private Sub LinkLabel5_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         Me.TextBox1.Focus()
-        Dim c As New System.Drawing.Color
-        c = System.Drawing.Color.FromArgb(DNBarsFontColor)
-
-        ColorDialog1.Color = c
+        ColorDialog1.Color = System.Drawing.Color.FromArgb(DNBarsFontColor)
 
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PB1bis.ForeColor = ColorDialog1.Color
@@ -172,10 +164,7 @@ Partial Public Class Form2
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Me.TextBox1.Focus()
-        Dim c As New System.Drawing.Color
-        c = System.Drawing.Color.FromArgb(DNBackground)
-
-        ColorDialog1.Color = c
+        ColorDialog1.Color = System.Drawing.Color.FromArgb(DNBackground)
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.Label19.BackColor = ColorDialog1.Color
 
@@ -282,8 +271,8 @@ Partial Public Class Form2
         Me.TextBox1.Focus()
         ' Hidden while the modal form is open and shown again after it closes.
         Me.Visible = False
-        Dim BoutiqueForm As New Form4
-        BoutiqueForm.ShowDialog()
+        Dim AboutForm As New Form4
+        AboutForm.ShowDialog()
         Me.Visible = True
     End Sub
 
@@ -407,9 +396,7 @@ Partial Public Class Form2
         ' Launch failures are ignored. The page opened is always the fixed one below, whatever the
         ' link carries.
         On Error Resume Next
-        Dim s As String
-        s = e.Link.LinkData
-        s = "http://software.example/paypal/"
+        Dim s As String = "http://software.example/paypal/"
         Process.Start(s)
     End Sub
 
@@ -457,8 +444,8 @@ Partial Public Class Form2
         Me.TextBox1.Focus()
         ' Hidden while the modal form is open and shown again after it closes.
         Me.Visible = False
-        Dim FRAP As New Form7
-        FRAP.ShowDialog()
+        Dim CountersForm As New Form7
+        CountersForm.ShowDialog()
         Me.Visible = True
     End Sub
 

@@ -222,7 +222,7 @@ Partial Public Class Form2
         ' can be restored after the reset.
         TempVis = DNForm1Visible
         DNForm1Visible = False
-        Me.Visible() = False
+        Me.Visible = False
         ' Lets the hide be processed before Timer5 starts.
         Application.DoEvents()
         Timer5.Enabled = True
