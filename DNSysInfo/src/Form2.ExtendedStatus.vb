@@ -267,16 +267,16 @@ LinkLabel18_LinkClicked_err:
         'List All drives
         Dim cDrv As DriveInfo.CDrive
         For Each cDrv In cDi.Drives
-            lstProc.Items.Add(cDrv.DriveLetter.ToString)
+            lstProc.Items.Add(cDrv.DriveLetter)
             ' Compares the result of the string test with False, so any type whose text is not "0"
             ' is printed as is. Type "0" gets the wording on the next line instead.
             If cDrv.DriveType.ToString = "0" = False Then lstProc.Items.Add("Drive Type: " & cDrv.DriveType.ToString)
             If cDrv.DriveType.ToString = "0" = True Then lstProc.Items.Add("Drive Type: " & "Unknown (Drive not present)")
-            lstProc.Items.Add("File System: " & cDrv.FileSystem.ToString)
-            lstProc.Items.Add("Drive Label: " & cDrv.Label.ToString)
-            lstProc.Items.Add("Total Space: " & cDrv.TotalSpace.Text.ToString)
-            lstProc.Items.Add("Free Space: " & cDrv.FreeSpace.Text.ToString)
-            lstProc.Items.Add("Serial Number: " & cDrv.SerialNumber.ToString)
+            lstProc.Items.Add("File System: " & cDrv.FileSystem)
+            lstProc.Items.Add("Drive Label: " & cDrv.Label)
+            lstProc.Items.Add("Total Space: " & cDrv.TotalSpace.Text)
+            lstProc.Items.Add("Free Space: " & cDrv.FreeSpace.Text)
+            lstProc.Items.Add("Serial Number: " & cDrv.SerialNumber)
             lstProc.Items.Add("")
         Next cDrv    'Loop
         lstProc.Items.Add("[Shared Folders]")

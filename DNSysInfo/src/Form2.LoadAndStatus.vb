@@ -400,14 +400,13 @@ Partial Public Class Form2
 		ComboBox2.Text = DNColNames(DBPB2Color)
 		ComboBox3.Text = DNColNames(DBPB3Color)
 
-		' FromArgb takes a packed ARGB Integer, so -16777216 is opaque black. CInt raises on a
-		' stored value above Integer.MaxValue.
-		PB1bis.BackColor = System.Drawing.Color.FromArgb(CInt(DNBarsColor))
-		PB2bis.BackColor = System.Drawing.Color.FromArgb(CInt(DNBarsColor))
-		PB3bis.BackColor = System.Drawing.Color.FromArgb(CInt(DNBarsColor))
-		PB1bis.ForeColor = System.Drawing.Color.FromArgb(CInt(DNBarsFontColor))
-		PB2bis.ForeColor = System.Drawing.Color.FromArgb(CInt(DNBarsFontColor))
-		PB3bis.ForeColor = System.Drawing.Color.FromArgb(CInt(DNBarsFontColor))
+		' FromArgb takes a packed ARGB Integer, so -16777216 is opaque black.
+		PB1bis.BackColor = System.Drawing.Color.FromArgb(DNBarsColor)
+		PB2bis.BackColor = System.Drawing.Color.FromArgb(DNBarsColor)
+		PB3bis.BackColor = System.Drawing.Color.FromArgb(DNBarsColor)
+		PB1bis.ForeColor = System.Drawing.Color.FromArgb(DNBarsFontColor)
+		PB2bis.ForeColor = System.Drawing.Color.FromArgb(DNBarsFontColor)
+		PB3bis.ForeColor = System.Drawing.Color.FromArgb(DNBarsFontColor)
 
 		PB1bis.Gradient_Fill_1 = DNCol(DBPB1Color, 1)
 
@@ -454,7 +453,7 @@ Partial Public Class Form2
 			PB3bis.Gradient_Fill_2 = DNCol(DBPB3Color, 1)
 		End If
 
-		Label19.BackColor = System.Drawing.Color.FromArgb(CInt(DNBackground))
+		Label19.BackColor = System.Drawing.Color.FromArgb(DNBackground)
 
 		DefColors()
 
