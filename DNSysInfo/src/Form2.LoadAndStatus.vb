@@ -12,7 +12,6 @@ Partial Public Class Form2
         Dim Cmd As Microsoft.Win32.RegistryKey, MemoryTotal As String
         Dim MemoryType As String
         Dim MemoryTypeCode As UShort
-        Dim Capacity As ULong
         ' Under Mono, showing the form again after a declined reset runs Load again: it keeps its place.
         If AffAvail Then Exit Sub
         ' Parks the form off-screen to the left while it loads; Timer2_Tick later centres it and
@@ -32,8 +31,6 @@ Partial Public Class Form2
         ' MemoryType keeps the type of the last module returned. If the query returns no rows, it
         ' stays Nothing and Label22 is left empty.
         For Each PhysicalMemory In MyModelQuery.Get()
-            Capacity = PhysicalMemory.Item("Capacity")
-
             MemoryTypeCode = PhysicalMemory.Item("MemoryType")
             MemoryType = MemoryTypeCode.ToString()
             ' Win32_PhysicalMemory MemoryType codes. Any code not listed here is shown as its
