@@ -346,9 +346,13 @@ LinkLabel18_LinkClicked_err:
         lstProc.Items.Add("Running Processes List: ")
         lstProc.Items.Add("")
         Dim oneProcess As Process
-        ' A snapshot taken once. A program with several instances appears once per instance.
+        ' A snapshot taken once. A program with several instances appears once per instance. A name
+        ' is read from the system when asked for, so a process that has ended since is left out.
         For Each oneProcess In Process.GetProcesses
-            lstProc.Items.Add(oneProcess.ProcessName)
+            Try
+                lstProc.Items.Add(oneProcess.ProcessName)
+            Catch ex As InvalidOperationException
+            End Try
         Next
 
     End Sub
