@@ -534,14 +534,14 @@ Partial Public Class Form2
 
     End Sub
     ''' <summary>
-    ''' Only the first tick moves the form: it centres and shows it, then sets the interval for
-    ''' later ticks to one second.
+    ''' Only the first tick once its opener has shown the form moves it: it centres it, then sets
+    ''' the interval for later ticks to one second. A tick before ShowDialog leaves it hidden.
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         On Error Resume Next
 
 
-        If AffAvail = False Then
+        If AffAvail = False And Me.Visible Then
             AffAvail = True
             Timer2.Interval = 1000
             ' Centres on the full primary monitor size, which includes the taskbar area.

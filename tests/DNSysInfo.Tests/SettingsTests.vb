@@ -30,6 +30,28 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub OnABusyMachineTheTrayStillOpensTheSettingsAsADialogWithTheStoredValues()
+        Reset()
+        SaveSetting("DNSysinfo", "Options", "DNDelayRefresh", 0.5)
+        LoadSettings()
+        Dim f As Form1 = StartDisplay()
+        Try
+            Dim refresh As Decimal = 0
+            WhenOpen(Of Form2)(Sub(s)
+                                   refresh = s.NumericUpDown1.Value
+                                   s.Button1.PerformClick()
+                               End Sub, Function(s) Not InitializingDN)
+            ' A message ahead of the opener's DoEvents holds it past Timer2's first tick (100 ms).
+            f.BeginInvoke(Sub() Threading.Thread.Sleep(300))
+            CallPrivate(f, "NotifyIcon1_MouseUp", f.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Assert.Equal(0.5D, refresh)
+            Assert.True(f.NotifyIcon1.Visible)
+        Finally
+            Finish(f)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OptionsShowTheirSettingAndAChangeIsStoredAndReachesTheDisplay()
         Reset()
         SaveSetting("DNSysinfo", "Options", "DNShowPerc1", False)
@@ -138,8 +160,16 @@ Public Class SettingsTests
                               Assert.True(s.TreeView2.Nodes(2).Nodes.Count = 6)
                               ' Inside the window (Mono's layout of the designer clips the bottom of the form).
                               Assert.True(s.GroupBox8.Visible And s.ClientRectangle.Contains(s.GroupBox8.Location) And s.GroupBox8.Right <= s.ClientSize.Width)
-                              CallPrivate(s, "LinkLabel22_LinkClicked", s.LinkLabel22, Click(s.LinkLabel22))
-                              Assert.Equal(1, s.lstProc.Items.Cast(Of String)().Count(Function(i) i = "[Processes]"))
+                              ' Refreshed while short-lived processes start and end: one that ends while listed is left out.
+                              Dim churn As Process = Process.Start(New ProcessStartInfo("sh", "-c ""while :; do /bin/true; done""") With {.UseShellExecute = False})
+                              Try
+                                  For i As Integer = 1 To 3
+                                      CallPrivate(s, "LinkLabel22_LinkClicked", s.LinkLabel22, Click(s.LinkLabel22))
+                                      Assert.Equal(1, s.lstProc.Items.Cast(Of String)().Count(Function(item) item = "[Processes]"))
+                                  Next
+                              Finally
+                                  churn.Kill()
+                              End Try
                               CallPrivate(s, "LinkLabel21_LinkClicked", s.LinkLabel21, Click(s.LinkLabel21))
                               Assert.True(s.GroupBox1.Visible And Not s.GroupBox8.Visible)
                           End Sub)
