@@ -2399,7 +2399,6 @@ Partial Public Class Form2
         '
         'Timer2
         '
-        Me.Timer2.Enabled = True
         '
         'ColorDialog1
         '
@@ -2416,7 +2415,6 @@ Partial Public Class Form2
         '
         'Timer3
         '
-        Me.Timer3.Enabled = True
         Me.Timer3.Interval = 500
         '
         'GroupBox7

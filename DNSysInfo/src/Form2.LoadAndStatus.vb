@@ -74,6 +74,10 @@ Partial Public Class Form2
 
         Cmd = Microsoft.Win32.Registry.LocalMachine
 
+        ' Started once loaded, not when the form is created: a tick before its opener's ShowDialog
+        ' would show it unloaded (Timer2) or draw bars that have no surface yet (Timer3).
+        Timer2.Enabled = True
+        Timer3.Enabled = True
 	End Sub
 
 	''' <summary>
@@ -534,14 +538,14 @@ Partial Public Class Form2
 
     End Sub
     ''' <summary>
-    ''' Only the first tick once its opener has shown the form moves it: it centres it, then sets
-    ''' the interval for later ticks to one second. A tick before ShowDialog leaves it hidden.
+    ''' Only the first tick moves the form: it centres and shows it, then sets the interval for
+    ''' later ticks to one second.
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         On Error Resume Next
 
 
-        If AffAvail = False And Me.Visible Then
+        If AffAvail = False Then
             AffAvail = True
             Timer2.Interval = 1000
             ' Centres on the full primary monitor size, which includes the taskbar area.

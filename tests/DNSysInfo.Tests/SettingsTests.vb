@@ -37,14 +37,19 @@ Public Class SettingsTests
         Dim f As Form1 = StartDisplay()
         Try
             Dim refresh As Decimal = 0
+            Dim clockRuns As Boolean = False
             WhenOpen(Of Form2)(Sub(s)
                                    refresh = s.NumericUpDown1.Value
+                                   Dim clock As String = s.Label12.Text
+                                   clockRuns = Pump(2, Function() s.Label12.Text <> clock)
                                    s.Button1.PerformClick()
                                End Sub, Function(s) Not InitializingDN)
-            ' A message ahead of the opener's DoEvents holds it past Timer2's first tick (100 ms).
-            f.BeginInvoke(Sub() Threading.Thread.Sleep(300))
+            ' A message ahead of the opener's DoEvents holds it past the first ticks of the settings'
+            ' Timer2 (100 ms) and Timer3 (500 ms).
+            f.BeginInvoke(Sub() Threading.Thread.Sleep(600))
             CallPrivate(f, "NotifyIcon1_MouseUp", f.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
             Assert.Equal(0.5D, refresh)
+            Assert.True(clockRuns, "the settings' status stopped")
             Assert.True(f.NotifyIcon1.Visible)
         Finally
             Finish(f)
