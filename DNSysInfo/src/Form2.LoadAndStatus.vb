@@ -75,9 +75,8 @@ Partial Public Class Form2
         Cmd = Microsoft.Win32.Registry.LocalMachine
 
         ' Started once loaded, not when the form is created: a tick before its opener's ShowDialog
-        ' would show it unloaded (Timer2) or draw bars that have no surface yet (Timer3).
+        ' would show it unloaded. Timer3 is started by InitSettings.
         Timer2.Enabled = True
-        Timer3.Enabled = True
 	End Sub
 
 	''' <summary>
