@@ -12,8 +12,12 @@ Partial Public Class Form2
         Dim Cmd As Microsoft.Win32.RegistryKey, MemoryTotal As String
         Dim MemoryType As String
         Dim MemoryTypeCode As UShort
-        ' Under Mono, showing the form again after a declined reset runs Load again: it keeps its place.
-        If AffAvail Then Exit Sub
+        ' Under Mono, showing the form again after a declined reset runs Load again: it keeps its place,
+        ' and its status, stopped by Form2_Closing when the hidden dialog ended, starts again.
+        If AffAvail Then
+            Timer3.Enabled = True
+            Exit Sub
+        End If
         ' Parks the form off-screen to the left while it loads; Timer2_Tick later centres it and
         ' makes it visible.
         Me.Left = (0 - (Me.Width + 500))

@@ -235,6 +235,8 @@ Public Class SettingsTests
                 Assert.True(Pump(5, Function() titles.Count = If(name = "LinkLabel6", 1, 2) AndAlso back.Visible AndAlso Not ResetAsk))
                 Pump(1.5)
                 Assert.True(back.Visible And Screen.PrimaryScreen.Bounds.Contains(back.Bounds), "the settings window is not back on screen")
+                Dim clock As String = back.Label12.Text
+                Assert.True(Pump(2, Function() back.Label12.Text <> clock), "the settings' status stopped")
                 back.Close()
                 ' Closed after No, the settings leave auto-hide and the alerts free again.
                 Assert.False(DNForm2Visible)
